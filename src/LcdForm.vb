@@ -1,0 +1,15 @@
+Imports System.Drawing.Drawing2D
+Partial Public Class LcdForm
+
+    Private Sub LcdForm_Paint(ByVal sender As System.Object, _
+                    ByVal e As System.Windows.Forms.PaintEventArgs) _
+                    Handles Me.Paint
+        Dim cmdx, cmdy As Byte
+        cmdx = 159
+        cmdy = 52
+        ' Text is drawn at the fixed pixel position 159,52, whatever the form's size.
+        e.Graphics.DrawString("Please Select ContorlType", New Font("Arail", 15, FontStyle.Bold), New SolidBrush(Color.Red), cmdx, cmdy)
+
+    End Sub
+
+End Class
