@@ -14,6 +14,7 @@ Public Module Harness
         Dim Main As HMC4000.FrmMain = Global.HMC4000.My.MyProject.Forms.FrmMain
         If Not Started Then
             Started = True
+            IO.File.Delete(IO.Path.Combine(Application.StartupPath, "HMC4000.ini"))
             Answer()
             Main.Show()
             PumpUntil(Function() Main.TreeView1.Nodes.Count > 2)
