@@ -1,5 +1,15 @@
 ' Tests of the module code: strings packed into the configuration, texts in both languages, settings file.
 Public Class ModulesTests
+    Implements IDisposable
+    ' Define's arrays as they were, put back after each test for the tests that share the program.
+    Private ReadOnly Kept As Dictionary(Of Reflection.FieldInfo, Object) = GetType(HMC4000.Define).GetFields().Where(Function(f) f.FieldType.IsArray AndAlso f.GetValue(Nothing) IsNot Nothing).ToDictionary(Function(f) f, Function(f) CType(f.GetValue(Nothing), Array).Clone())
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each Field In Kept
+            Field.Key.SetValue(Nothing, Field.Value)
+        Next
+    End Sub
+
     Private Shared Sub Prepare(ByVal Lang As String)
         ReDim HMC4000.Define.IndataConfig(558), HMC4000.Define.ModConfig(558), HMC4000.Define.GetName(558)
         HMC4000.Common.ReadInitValue()
@@ -65,7 +75,6 @@ Public Class ModulesTests
             Assert.Equal({"HMC4000CAN", "1", "/dev/ttyUSB7", "9600", "1111", "abc", "3333"}, HMC4000.Define.InitValue)
         Finally
             IO.File.Delete(File)
-            HMC4000.Common.ReadInitValue()
         End Try
     End Sub
 End Class
