@@ -507,6 +507,8 @@ Partial Public Class FrmMain
     ''' be 0 or 1, because the tag code below expects the tree to exist.
     ''' </summary>
     Public Sub TreeLanguage()
+        ' Mono's Clear would select another node and run AfterSelect on the half-cleared tree.
+        TreeView1.SelectedNode = Nothing
         If InitValue(1) = 0 Then
             TreeView1.Nodes.Clear()
             TreeView1.BeginUpdate()

@@ -7,9 +7,9 @@ Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
 
     Dim tools_bool As Boolean
-    Dim Panel1_With As Integer
+    Dim Panel1_With As Integer = 200
 
-    Private Sub printButton_Click()
+    Private Sub printButton_Click() Handles 打印PToolStripMenuItem.Click
         Dim FileNumTemp As Integer
 
         Dim info As String = ""

@@ -10,7 +10,7 @@ Partial Public Class FrmMain
 
     Private LFlag As Boolean
     Private PNodeIndex As Integer, ChildIndex As Integer
-    Public fr As Form
+    Public fr As New Form
 
     ''' <summary>
     ''' 打开已保存的控制模块
