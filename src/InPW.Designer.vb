@@ -1,3 +1,4 @@
+' InPW's controls: the password box with OK and Cancel.
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class InPW
     Inherits System.Windows.Forms.Form
