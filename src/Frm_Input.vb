@@ -1,0 +1,4 @@
+' A page the tree opens; its content is not in the project.
+Public Class Frm_Input
+    Inherits System.Windows.Forms.Form
+End Class
