@@ -39,7 +39,7 @@ Partial Class Frm_Calibrate_VoltCurrent
         Me.DataGridView1.Location = New System.Drawing.Point(12, 12)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.RowHeadersVisible = False
-        Me.DataGridView1.Size = New System.Drawing.Size(240, 400)
+        Me.DataGridView1.Size = New System.Drawing.Size(222, 400)
         Me.DataGridView1.TabIndex = 0
         '
         'Column1
@@ -69,7 +69,7 @@ Partial Class Frm_Calibrate_VoltCurrent
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(264, 464)
+        Me.ClientSize = New System.Drawing.Size(246, 464)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.DataGridView1)
         Me.Name = "Frm_Calibrate_VoltCurrent"
