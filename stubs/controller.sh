@@ -50,9 +50,12 @@ case "$1" in
     stop) stop "$2" ;;
     program)
         root=$(dirname "$here")
-        [ -f "$root/src/bin/Debug/net48/HMC4000.exe" ] || dotnet build "$root/src" >/dev/null
+        out=$root/src/bin/Debug/net48
+        dotnet build "$root/src" >/dev/null
+        # With no settings file yet, the program starts on the stand-in's port.
+        [ -f "$out/HMC4000.ini" ] || echo "端口=/dev/ttyUSB7" >"$out/HMC4000.ini"
         start "${2:-$here/registers.txt}" 7
         trap 'stop 7' EXIT
-        LD_PRELOAD=$lib MONO_IOMAP=all mono "$root/src/bin/Debug/net48/HMC4000.exe" ;;
+        LD_PRELOAD=$lib MONO_IOMAP=all mono "$out/HMC4000.exe" ;;
     *) echo "usage: $0 exec CMD... | start REGFILE [N] | stop [N] | program [REGFILE]" >&2; exit 2 ;;
 esac

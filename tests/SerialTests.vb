@@ -5,36 +5,48 @@ Public Class SerialTests
 
     <Fact>
     Public Sub ConnectsReadsModelAndConfigAndFindsTheControllerAgain()
-        Dim Main As HMC4000.FrmMain = Harness.MainWindow()
-        Dim Regs As String = "6422=3" & vbLf & "16=321" & vbLf & "46=35" & vbLf
-        For i As Integer = 0 To 17
-            Regs &= Map(i, 1) & "=" & (Map(i, 0) + 1000) & vbLf
-        Next
-        HMC4000.Define.InitValue(2) = ControllerStandIn.Start(Regs)
-        Main.ComCheck()
-        Assert.True(Harness.PumpUntil(Function() HMC4000.Define.RealTimeData(0) = 321))
-        Assert.Equal("HMC4000M-CAN", HMC4000.Define.InitValue(0))
-        Assert.True(Main.HMC4000M_CANMenuItem.Checked)
-        Assert.Equal(9600, HMC4000.Define.COM.BaudRate)
-        Assert.Equal(HMC4000.Common.Info(HMC4000.info_Text.已连接), Main.ToolStripStatusLabel2.Text)
-        Assert.Equal(30, Main.ToolStripProgressBar1.Value)
-        For i As Integer = 0 To 17
-            Assert.Equal(Map(i, 0) + 1000, CInt(HMC4000.Define.ModConfig(Map(i, 0))))
-        Next
+        ' The steps are run one by one, as TmrMain_Tick runs them.
+        Alone(Sub(Main)
+                  Dim Regs As String = "6422=3" & vbLf & "16=321" & vbLf & "46=35" & vbLf
+                  For i As Integer = 0 To 17
+                      Regs &= Map(i, 1) & "=" & (Map(i, 0) + 1000) & vbLf
+                  Next
+                  Dim Port As String = ControllerStandIn.Start(Regs)
+                  HMC4000.Define.InitValue(2) = Port
+                  Main.ComCheck()
+                  Assert.Equal(Port, Main.ToolStripSplitButton1.Text)
+                  HMC4000.Define.WorkNum = 0
+                  Steps(3)
+                  Assert.Equal(321, CInt(HMC4000.Define.RealTimeData(0)))
+                  Assert.False(HMC4000.Define.Com_Err Or HMC4000.Define.ComData_Err)
+                  Assert.Equal("HMC4000M-CAN", HMC4000.Define.InitValue(0))
+                  Assert.True(Main.HMC4000M_CANMenuItem.Checked)
+                  Assert.Equal(9600, HMC4000.Define.COM.BaudRate)
+                  Assert.Equal(30, Main.ToolStripProgressBar1.Value)
+                  For i As Integer = 0 To 17
+                      Assert.Equal(Map(i, 0) + 1000, CInt(HMC4000.Define.ModConfig(Map(i, 0))))
+                  Next
 
-        ControllerStandIn.Stop()
-        Assert.True(Harness.PumpUntil(Function() Main.ToolStripStatusLabel2.Text = HMC4000.Common.Info(HMC4000.info_Text.未连接)))
-        HMC4000.Define.InitValue(2) = ControllerStandIn.Start("6422=0" & vbLf & "16=654" & vbLf & "4096=77")
-        Main.ComCheck()
-        Assert.True(Harness.PumpUntil(Function() HMC4000.Define.RealTimeData(0) = 654))
-        Assert.Equal("HMC4000MPU", HMC4000.Define.InitValue(0))
-        Assert.Equal(77, CInt(HMC4000.Define.ModConfig(0)))
-        ControllerStandIn.Stop()
+                  ' The port removed: the poll fails, then reopening it fails.
+                  ControllerStandIn.Stop()
+                  Steps(1)
+                  Assert.True(HMC4000.Define.ComData_Err)
+                  Steps(1)
+                  Assert.True(HMC4000.Define.Com_Err)
+
+                  ' Restarted with other values: the port list's refresh finds it again.
+                  HMC4000.Define.InitValue(2) = ControllerStandIn.Start("6422=0" & vbLf & "16=654" & vbLf & "4096=77")
+                  Main.ComCheck()
+                  Steps(3)
+                  Assert.Equal(654, CInt(HMC4000.Define.RealTimeData(0)))
+                  Assert.Equal("HMC4000MPU", HMC4000.Define.InitValue(0))
+                  Assert.Equal(77, CInt(HMC4000.Define.ModConfig(0)))
+              End Sub)
     End Sub
 
     <Fact>
     Public Sub WritesLand()
-        Alone(Sub()
+        Alone(Sub(Main)
                   HMC4000.Define.InitValue(2) = ControllerStandIn.Start("6422=1")
                   Assert.True(HMC4000.Communication.OpenCom())
                   ' As WriteConfig writes a register and step 4 a coil.
@@ -47,7 +59,7 @@ Public Class SerialTests
 
     <Fact>
     Public Sub RefusesBadRepliesAndMissingPorts()
-        Alone(Sub()
+        Alone(Sub(Main)
                   HMC4000.Define.InitValue(2) = ControllerStandIn.Start("16=5" & vbLf & "127=9")
                   Assert.True(HMC4000.Communication.OpenCom())
                   ' InData grows to the longest read and is never made smaller.
@@ -112,15 +124,22 @@ Public Class SerialTests
               End Sub)
     End Sub
 
-    ' Runs Body with the program's poll stopped, so that only the test talks on the port.
-    Private Sub Alone(ByVal Body As System.Action)
+    ' Runs Body with the program's timer stopped, so that only the test talks on the port. Under Mono,
+    ' DoEvents hardly returns while TmrMain polls every 5 ms, so no pumping is done while connected.
+    Private Sub Alone(ByVal Body As Action(Of HMC4000.FrmMain))
         Dim Main As HMC4000.FrmMain = Harness.MainWindow()
         Main.TmrMain.Stop()
         Try
-            Body()
+            Body(Main)
         Finally
             ControllerStandIn.Stop()
             Main.TmrMain.Start()
         End Try
+    End Sub
+
+    Private Sub Steps(ByVal n As Integer)
+        For i As Integer = 1 To n
+            HMC4000.HMC4000MainF.HMC4000_Main()
+        Next
     End Sub
 End Class
