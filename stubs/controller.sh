@@ -38,7 +38,7 @@ start() {
     mkdir -p "$d" && rm -f "$d/state"
     socat pty,raw,echo=0,link=/dev/ttyUSB$n pty,raw,echo=0,link=$d/peer >/dev/null 2>&1 &
     echo $! >"$d/socat.pid"
-    while [ ! -e "$d/peer" ] || [ ! -e /dev/ttyUSB$n ]; do sleep 0.05; done
+    while [ ! -e "$d/peer" ] || [ ! -e /dev/ttyUSB$n ]; do kill -0 $! 2>/dev/null || exit 1; sleep 0.05; done
     mono "$exe" "$d/peer" "$1" "$d/state" >"$d/log" 2>&1 &
     echo $! >"$d/stand-in.pid"
     while [ ! -f "$d/state" ]; do kill -0 $! 2>/dev/null || { cat "$d/log" >&2; exit 1; }; sleep 0.05; done
