@@ -38,7 +38,7 @@ start() {
     mkdir -p "$d" && rm -f "$d/state"
     socat pty,raw,echo=0,link=/dev/ttyUSB$n pty,raw,echo=0,link=$d/peer >/dev/null 2>&1 &
     echo $! >"$d/socat.pid"
-    while [ ! -e "$d/peer" ] || [ ! -e /dev/ttyUSB$n ]; do sleep 0.05; done
+    while [ ! -e "$d/peer" ] || [ ! -e /dev/ttyUSB$n ]; do kill -0 $! 2>/dev/null || exit 1; sleep 0.05; done
     mono "$exe" "$d/peer" "$1" "$d/state" >"$d/log" 2>&1 &
     echo $! >"$d/stand-in.pid"
     while [ ! -f "$d/state" ]; do kill -0 $! 2>/dev/null || { cat "$d/log" >&2; exit 1; }; sleep 0.05; done
@@ -50,9 +50,12 @@ case "$1" in
     stop) stop "$2" ;;
     program)
         root=$(dirname "$here")
-        [ -f "$root/src/bin/Debug/net48/HMC4000.exe" ] || dotnet build "$root/src" >/dev/null
+        out=$root/src/bin/Debug/net48
+        dotnet build "$root/src" >/dev/null
+        # With no settings file yet, the program starts on the stand-in's port.
+        [ -f "$out/HMC4000.ini" ] || echo "端口=/dev/ttyUSB7" >"$out/HMC4000.ini"
         start "${2:-$here/registers.txt}" 7
         trap 'stop 7' EXIT
-        LD_PRELOAD=$lib MONO_IOMAP=all mono "$root/src/bin/Debug/net48/HMC4000.exe" ;;
+        LD_PRELOAD=$lib MONO_IOMAP=all mono "$out/HMC4000.exe" ;;
     *) echo "usage: $0 exec CMD... | start REGFILE [N] | stop [N] | program [REGFILE]" >&2; exit 2 ;;
 esac
