@@ -32,20 +32,20 @@ Partial Class MyControl
         'Label1 名称
         '
         Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(3, 12)
+        Me.Label1.Location = New System.Drawing.Point(3, 9)
         Me.Label1.Name = "Label1"
         '
         'myTrackBar1
         '
         Me.myTrackBar1.AutoSize = False
-        Me.myTrackBar1.Location = New System.Drawing.Point(130, 4)
+        Me.myTrackBar1.Location = New System.Drawing.Point(130, 2)
         Me.myTrackBar1.Name = "myTrackBar1"
         Me.myTrackBar1.Size = New System.Drawing.Size(140, 30)
         Me.myTrackBar1.TickStyle = System.Windows.Forms.TickStyle.None
         '
         'NumericUpDown1
         '
-        Me.NumericUpDown1.Location = New System.Drawing.Point(285, 9)
+        Me.NumericUpDown1.Location = New System.Drawing.Point(285, 6)
         Me.NumericUpDown1.Name = "NumericUpDown1"
         Me.NumericUpDown1.Size = New System.Drawing.Size(65, 21)
         '
@@ -74,7 +74,7 @@ Partial Class MyControl
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.Label4)
         Me.Name = "MyControl"
-        Me.Size = New System.Drawing.Size(515, 38)
+        Me.Size = New System.Drawing.Size(515, 32)
         CType(Me.myTrackBar1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.NumericUpDown1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

@@ -147,9 +147,9 @@ Public Class MyControl
         myTrackBar1.Value = Math.Round(NumericUpDown1.Value * k)
         myTrackBar1.Left = 130 + mTrackMove
         NumericUpDown1.Left = 285 + mNumMove
-        Label2.Location = New Point(NumericUpDown1.Right + 2, 12)
-        Label4.Location = New Point(NumericUpDown1.Right + 32, 12)
-        Label3.Location = New Point(440 + mRangeMove, 12)
+        Label2.Location = New Point(NumericUpDown1.Right + 2, 9)
+        Label4.Location = New Point(NumericUpDown1.Right + 32, 9)
+        Label3.Location = New Point(440 + mRangeMove, 9)
         Dim v As Decimal = NumericUpDown1.Value
         Label4.Visible = mStyle <> CVType.正常显示
         If mStyle = CVType.百分比显示 Then
