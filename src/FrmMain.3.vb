@@ -203,7 +203,7 @@ Partial Public Class FrmMain
             ' The file is closed before the message so the handle is not left open after a
             ' failure.
             FileClose(FileNumTemp)
-            MsgBox(Info(info_Text.打印发生错误))
+            MsgBox(Common.Info(info_Text.打印发生错误))
             Exit Sub
         End Try
 
@@ -255,7 +255,7 @@ Partial Public Class FrmMain
                 streamToPrint.Close()
             End If
 
-            MsgBox(Info(info_Text.打印发生错误))
+            MsgBox(Common.Info(info_Text.打印发生错误))
             Exit Sub
         End Try
 
