@@ -43,7 +43,10 @@ Public Module Harness
         For Each Dialog As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not Dialog.Modal OrElse Not Dialog.Visible Then Continue For
             ' A print preview is answered once it has rendered its pages, as a user sees them.
-            If TypeOf Dialog Is PrintPreviewDialog AndAlso GetType(PrintPreviewControl).GetField("page_infos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(CType(Dialog, PrintPreviewDialog).PrintPreviewControl) Is Nothing Then Continue For
+            If TypeOf Dialog Is PrintPreviewDialog Then
+                Dim Preview As PrintPreviewControl = CType(Dialog, PrintPreviewDialog).PrintPreviewControl
+                If GetType(PrintPreviewControl).GetField("page_infos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Preview) Is Nothing Then Preview.Refresh() : Continue For
+            End If
             Dim Field = Dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             If Field IsNot Nothing Then Seen.Add(CStr(Field.GetValue(Dialog)))
             Dim Item As Object = If(Answers.Count > 0, Answers.Dequeue(), If(Field Is Nothing, DialogResult.Cancel, DialogResult.OK))
