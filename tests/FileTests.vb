@@ -7,7 +7,7 @@ Public Class FileTests
         Dim Path As String = IO.Path.Combine(IO.Path.GetTempPath(), "hmc4000_test.hgm")
         IO.File.Delete(Path)
         f.HMC4000CANMenuItem1.PerformClick()
-        HMC4000.Define.IndataConfig(39) = 245
+        HMC4000.Define.IndataConfig(100) = 245
         HMC4000.Define.IndataConfig(338) = 65535
         HMC4000.Define.Config_string_define(3) = "发电机组"
         Harness.Answer(Path, DialogResult.OK)
@@ -16,17 +16,17 @@ Public Class FileTests
         Assert.Equal("File version = Ver1.0.1.4", Lines(0))
         Assert.Equal("控制器型号 = HMC4000CAN", Lines(1))
         Assert.Equal(363, Lines.Length)
-        Assert.Equal(HMC4000.Define.GetName(39) & " = 245", Lines(2 + 39))
+        Assert.Equal(HMC4000.Define.GetName(100) & " = 245", Lines(2 + 100))
         Assert.Equal(361, Lines.Skip(2).Select(Function(l) l.Split("="c)(0)).Distinct().Count())
 
         ' A new M-MPU configuration, then the file brings back its type, values and strings.
         f.HMC4000M_MPUMenuItem1.PerformClick()
-        Assert.Equal(0, CInt(HMC4000.Define.IndataConfig(39)))
+        Assert.Equal(0, CInt(HMC4000.Define.IndataConfig(100)))
         Harness.Answer(Path)
         f.OpenToolStripMenuItem.PerformClick()
         Assert.Equal("HMC4000CAN", HMC4000.Define.InitValue(0))
         Assert.True(f.HMC4000CANMenuItem.Checked)
-        Assert.Equal(245, CInt(HMC4000.Define.IndataConfig(39)))
+        Assert.Equal(245, CInt(HMC4000.Define.IndataConfig(100)))
         Assert.Equal(65535, CInt(HMC4000.Define.IndataConfig(338)))
         Assert.Equal("发电机组", HMC4000.Define.Config_string_define(3))
         Assert.Equal(Path, f.ToolStripTextBox4.Text)
