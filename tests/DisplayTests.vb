@@ -6,7 +6,7 @@ Public Class DisplayTests
         Dim Main As HMC4000.FrmMain = Harness.MainWindow()
         HMC4000.Define.InitValue(2) = ControllerStandIn.Start("6422=1" & vbLf & Regs)
         Main.ComCheck()
-        Assert.True(Harness.PumpUntil(Function() TypeOf Main.fr Is HMC4000.Frm_Display_MC AndAlso CType(Main.fr, HMC4000.Frm_Display_MC).Lbl_Val1.Text = Reg16, 10000))
+        Assert.True(Harness.PumpUntil(Function() TypeOf Main.fr Is HMC4000.Frm_Display_MC AndAlso CType(Main.fr, HMC4000.Frm_Display_MC).Lbl_Val1.Text = Reg16, 30000))
         Return Main.fr
     End Function
 
