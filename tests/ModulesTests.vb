@@ -1,8 +1,13 @@
-' Tests of the module code: strings packed into the configuration, texts in both languages, settings file.
+' Tests of the module code: strings packed into the configuration, texts in both languages, settings file, print tables, log names.
 Public Class ModulesTests
     Implements IDisposable
-    ' Define's arrays as they were, put back after each test for the tests that share the program.
-    Private ReadOnly Kept As Dictionary(Of Reflection.FieldInfo, Object) = GetType(HMC4000.Define).GetFields().Where(Function(f) f.FieldType.IsArray AndAlso f.GetValue(Nothing) IsNot Nothing).ToDictionary(Function(f) f, Function(f) CType(f.GetValue(Nothing), Array).Clone())
+    ' Define's arrays as the running program has them, put back after each test.
+    Private ReadOnly Kept As Dictionary(Of Reflection.FieldInfo, Object)
+
+    Public Sub New()
+        Harness.MainWindow()
+        Kept = GetType(HMC4000.Define).GetFields().Where(Function(f) f.FieldType.IsArray AndAlso f.GetValue(Nothing) IsNot Nothing).ToDictionary(Function(f) f, Function(f) CType(f.GetValue(Nothing), Array).Clone())
+    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each Field In Kept
@@ -11,8 +16,6 @@ Public Class ModulesTests
     End Sub
 
     Private Shared Sub Prepare(ByVal Lang As String)
-        ReDim HMC4000.Define.IndataConfig(558), HMC4000.Define.ModConfig(558), HMC4000.Define.GetName(558)
-        HMC4000.Common.ReadInitValue()
         HMC4000.Define.InitValue(1) = Lang
         HMC4000.Common.ReadWords()
     End Sub
@@ -20,6 +23,7 @@ Public Class ModulesTests
     <Fact>
     Public Sub StringsSurvivePackingAndUnpacking()
         Prepare("0")
+        ReDim HMC4000.Define.ModConfig(558)
         For i = 0 To 10
             HMC4000.Define.Config_string_define(i) = "" : HMC4000.Define.Config_string_define_US(i) = ""
         Next
@@ -75,6 +79,41 @@ Public Class ModulesTests
             Assert.Equal({"HMC4000CAN", "1", "/dev/ttyUSB7", "9600", "1111", "abc", "3333"}, HMC4000.Define.InitValue)
         Finally
             IO.File.Delete(File)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ControllerConfigPrintsAndLogStopsAtEmptySlot()
+        Dim f = Harness.MainWindow()
+        ' 4099 is index 3 (printed signed), 5917 index 232 (an Input entry); 32768.. hold string 1, "发电";
+        ' log slot 1 holds a stop alarm, code 5, slot 0 is empty.
+        HMC4000.Define.InitValue(2) = ControllerStandIn.Start("6422=1" & vbLf & "4099=65535" & vbLf & "5917=40000" & vbLf & "32768=47010" & vbLf & "32769=46567" & vbLf & "24576=2" & vbLf & "24582=261")
+        Try
+            f.ComCheck()
+            Harness.Seen.Clear()
+            Harness.Answer(DialogResult.OK, DialogResult.OK)
+            f.ToolStripButton9.PerformClick()
+            Assert.True(Harness.PumpUntil(Function() Harness.Seen.Count = 2, 10000))
+            Assert.Equal(HMC4000.Common.Info(HMC4000.info_Text.读取配置完成), Harness.Seen(1))
+            Assert.Equal("发电", HMC4000.Define.Config_string_define_CN(0))
+            Harness.Answer(DialogResult.Cancel)
+            f.打印PToolStripMenuItem.PerformClick()
+            Dim Listed As String() = IO.File.ReadAllLines(IO.Path.Combine(Application.StartupPath, "PrintConfigTemp.hgm"))
+            Assert.Equal(351, Listed.Length)
+            Assert.Contains(HMC4000.Define.GetName(3) & "=-1", Listed)
+            Assert.Contains(HMC4000.Define.GetName(232) & "=40000", Listed)
+            Assert.Contains(HMC4000.Define.GetName(339) & "=47010", Listed)
+            Assert.Contains(HMC4000.Define.GetName(340) & "=46567", Listed)
+
+            HMC4000.Define.ComCmd.ReadEventLog = True
+            HMC4000.Define.ComCmd.ReadAlarmOrEventLog = True
+            HMC4000.Define.WorkNum = 6
+            Assert.True(Harness.PumpUntil(Function() Harness.Seen.Count = 3))
+            Assert.Equal(HMC4000.Common.Info(HMC4000.info_Text.读记录成功), Harness.Seen(2))
+            Assert.Equal({HMC4000.Common.Info(HMC4000.info_Text.停机报警), HMC4000.Common.AlarmLogName(1, 5)}, {HMC4000.Define.EventLog(0, 0), HMC4000.Define.EventLog(0, 1)})
+            Assert.Null(HMC4000.Define.EventLog(1, 1))
+        Finally
+            ControllerStandIn.Stop()
         End Try
     End Sub
 End Class
