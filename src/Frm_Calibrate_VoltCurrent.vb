@@ -23,7 +23,7 @@ Public Class Frm_Calibrate_VoltCurrent
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim i As Integer
         For i = 0 To 58
-            If Not Edited(i) And Not (DataGridView1.IsCurrentCellInEditMode AndAlso DataGridView1.CurrentCell.RowIndex = i) Then
+            If Not Edited(i) And Not (DataGridView1.IsCurrentCellInEditMode AndAlso DataGridView1.CurrentCell.RowIndex = i) And DataGridView1.Rows(i).Cells(1).Value <> JZSJData(i) Then
                 DataGridView1.Rows(i).Cells(1).Value = JZSJData(i)
             End If
         Next
