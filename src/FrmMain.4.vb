@@ -39,6 +39,11 @@ Partial Public Class FrmMain
         CancelFlag = 0
     End Sub
 
+    ' Under Mono a maximized page with AutoSize resizes itself without end; it is sized by the window.
+    Private Sub FrmMain_MdiChildActivate(ByVal sender As Object, ByVal e As EventArgs) Handles Me.MdiChildActivate
+        If ActiveMdiChild IsNot Nothing Then ActiveMdiChild.AutoSize = False
+    End Sub
+
     Private Sub StateChange(ByVal sender As Object, ByVal e As EventArgs)
         Label1_Click()
     End Sub
