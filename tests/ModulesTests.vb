@@ -113,7 +113,9 @@ Public Class ModulesTests
             Assert.Equal({HMC4000.Common.Info(HMC4000.info_Text.停机报警), HMC4000.Common.AlarmLogName(1, 5)}, {HMC4000.Define.EventLog(0, 0), HMC4000.Define.EventLog(0, 1)})
             Assert.Null(HMC4000.Define.EventLog(1, 1))
         Finally
+            ' Left as the other tests expect: the program has seen the controller go.
             ControllerStandIn.Stop()
+            Harness.PumpUntil(Function() HMC4000.Define.Com_Err)
         End Try
     End Sub
 End Class
