@@ -1,6 +1,7 @@
 ' Common: texts in both languages, settings file, alarm names, print tables and string packing.
 Module Common
-    Private Words_C(), Words_E() As String
+    Private Words_E() As String = {"Save", "Shutdown Alarm", "Write data failed", "Wrong password or no permission", "Connected", "Printing error", "Error opening file", "Prompt", "File saved", "Wrong file type", "The program is already open", "Not connected", "Module configuration written", "Clearing records failed", "Records cleared", "Write the configuration to the module? Non-professionals must not operate", "Read the module configuration?", "Warning", "Warning Alarm", "Reading data failed", "Configuration read", "Configuration data error", "Reading records failed", "Records read", "Exit?", "Error"}
+    Private Words_C() As String = Array.ConvertAll([Enum].GetNames(GetType(info_Text)), Function(Name) Name.Replace("_", "，"))
     Private GB As System.Text.Encoding = System.Text.Encoding.GetEncoding(936) '控制器字库编码 GB2312
     Private IniFile As String = Application.StartupPath + "\HMC4000.ini"
 
@@ -44,14 +45,8 @@ Module Common
         Next
     End Sub
 
-    '加载中英文提示、打印表及参数名称
+    '加载打印表及参数名称
     Public Sub ReadWords()
-        Words_E = {"Save", "Shutdown Alarm", "Write data failed", "Wrong password or no permission", "Connected", "Printing error", "Error opening file", "Prompt", "File saved", "Wrong file type", "The program is already open", "Not connected", "Module configuration written", "Clearing records failed", "Records cleared", "Write the configuration to the module? Non-professionals must not operate", "Read the module configuration?", "Warning", "Warning Alarm", "Reading data failed", "Configuration read", "Configuration data error", "Reading records failed", "Records read", "Exit?", "Error"}
-        ReDim Words_C(Words_E.Length - 1)
-        For i As Integer = 0 To Words_C.Length - 1
-            Words_C(i) = CType(i, info_Text).ToString().Replace("_", "，")
-        Next
-
         Dim N(65535) As String
         For i As Integer = 0 To 65535
             N(i) = CStr(i)

@@ -24,6 +24,8 @@ Public Class Frm_Bat
     Private Sub Frm_Volt_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Language_Translate()
         ReadValue()
+        ' A load asked for before the page opened is done; a dialog's EnabledChanged must not repeat it.
+        Define.ReadWriteFlag = 0
     End Sub
 
 

@@ -6,6 +6,7 @@ Public Class InPW
         Label1.Text = IIf(InitValue(1) = 1, "Enter the password:", "请输入密码：")
         OK_Button.Text = IIf(InitValue(1) = 1, "OK", "确定")
         Cancel_Button.Text = IIf(InitValue(1) = 1, "Cancel", "取消")
+        TextBox1.Clear()
     End Sub
 
     Private Sub OK_Button_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OK_Button.Click

@@ -50,6 +50,23 @@ Public Class BatPageTests
     End Sub
 
     <Fact>
+    Public Sub EditSurvivesSaveAsAfterNewOnTheDataPage()
+        Dim f = Harness.MainWindow()
+        Dim Path As String = IO.Path.Combine(IO.Path.GetTempPath(), "hmc4000_bat.hgm")
+        IO.File.Delete(Path)
+        Try
+            f.TreeView1.SelectedNode = f.TreeView1.Nodes(1).Nodes(0) '数据监控
+            f.HMC4000CANMenuItem1.PerformClick()
+            OpenPage().MyControl1.NumericUpDown1.Value = 12
+            Harness.Answer(Path, DialogResult.OK)
+            f.另存为ToolStripMenuItem.PerformClick()
+            Assert.Contains(HMC4000.Define.GetName(39) & " = 120", IO.File.ReadAllLines(Path))
+        Finally
+            Restore()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub RatedVoltageDrivesPercentVolts()
         Dim p = OpenPage()
         Try

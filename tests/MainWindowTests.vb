@@ -74,7 +74,16 @@ Public Class MainWindowTests
         f.操作权限ToolStripMenuItem.PerformClick()
         Levels.Add(HMC4000.Define.OperatePower)
         Assert.Equal({2, 3, 4, 0, 4, 4}, Levels)
+        ' Opened again, the box no longer holds the last password.
+        Assert.Equal("", Global.HMC4000.My.MyProject.Forms.InPW.TextBox1.Text)
         HMC4000.Define.OperatePower = 0
+    End Sub
+
+    <Fact>
+    Public Sub HelpFilesStandBesideTheProgram()
+        For Each Name In {"Help_CN.chm", "Help_US.chm"}
+            Assert.True(IO.File.Exists(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Name)), Name)
+        Next
     End Sub
 
     <Fact>
