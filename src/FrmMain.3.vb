@@ -43,9 +43,8 @@ Partial Public Class FrmMain
             If Mid(InitValue(0), 1, 7) = "HMC4000" Then
                 Hold_i = 0
                 While Hold_i < 350
-                    ' Only values above 32768 go through Common.Cint16; 32768 itself prints
-                    ' unchanged.
-                    If IndataConfig(Hold_i) > 32768 Then
+                    ' Values from 32768 up go through Common.Cint16 and print as negative numbers.
+                    If IndataConfig(Hold_i) > 32767 Then
                         info = GetName(Hold_i) + "=" + Common.Cint16(IndataConfig(Hold_i)).ToString()
                     Else
                         info = GetName(Hold_i) + "=" + IndataConfig(Hold_i).ToString()
@@ -59,11 +58,11 @@ Partial Public Class FrmMain
 
                         Case 0, 6, 10, 14, 18, 22, 26, 30, 34, 38, 42, 46, 50, 54, 57, 58, 73, 81, 85, 89, 93, 97, 101, 105, 109, 113, 117, 121, 125, 135, 139, 143, 147, 151, 155, 159, 163, 167, 171, 175, 179, 183, 193, 196, 199, 200, 201, 210, 214, 217, 220, 223, 226, 229
                             ' One decimal place; for example, a raw 235 prints as 23.5.
-                            info = GetName(Hold_i) + "=" + Format(IndataConfig(Hold_i) / 10, "0.0").ToString()
+                            info = GetName(Hold_i) + "=" + Format(Common.Cint16(IndataConfig(Hold_i)) / 10, "0.0").ToString()
 
                         Case 53, 2291, 2298, 2305, 2312, 2319
                             ' Two decimal places; for example, a raw 1234 prints as 12.34.
-                            info = GetName(Hold_i) + "=" + Format(IndataConfig(Hold_i) / 100, "0.00").ToString()
+                            info = GetName(Hold_i) + "=" + Format(Common.Cint16(IndataConfig(Hold_i)) / 100, "0.00").ToString()
 
                         Case 1, 4, 8, 12, 16, 20, 24, 28, 32, 36, 40, 44, 48, 52, 56, 76, 79, 83, 87, 91, 95, 99, 103, 107, 111, 115, 119, 123, 127, 133, 137, 141, 145, 149, 153, 157, 161, 165, 169, 173, 177, 181, 191, 194, 197, 213, 216, 219, 222, 225, 228
                             ' Values other than 0 or 1 keep the plain number set before the
@@ -275,39 +274,37 @@ Partial Public Class FrmMain
         End If
 
         ' Two columns per page, so BaseNum is twice the lines that fit in one column; for example,
-        ' a height of 900 with a font height of 16 gives CInt(56.25) = 56, so BaseNum is 112.
-        BaseNum = 2 * CInt(ev.MarginBounds.Height / printFont.GetHeight(ev.Graphics))
+        ' a height of 900 with a font height of 16 gives Int(56.25) = 56, so BaseNum is 112.
+        BaseNum = 2 * Int(ev.MarginBounds.Height / printFont.GetHeight(ev.Graphics))
 
-        If Mid(InitValue(0), 1, 7) = "HMC4000" Then
-            ' -Int(-x) rounds up. The page total assumes a fixed 1000 lines for HMC4000 and 40
-            ' otherwise, not the real file length; for example, 1000 / 112 = 8.93 gives 9 pages.
-            Lines = -Int(Val(-1000) / BaseNum)
-        Else
-            Lines = -Int(Val(-40) / BaseNum)
-        End If
+        ' -Int(-x) rounds up. The page total is the file's line count over BaseNum; for example,
+        ' 351 / 112 = 3.13 gives 4 pages.
+        Lines = -Int(-File.ReadAllLines(Application.StartupPath + "\PrintConfigTemp.hgm").Length / BaseNum)
 
         PageNum += 1
+        Dim TitleFont As New Font("Arial", 14)
 
         If InitValue(1) = 0 Then
 
             If Mid(InitValue(0), 1, 7) = "HMC4000" Then
-                ev.Graphics.DrawString("HMC4000模块配置清单", New Font("Arial", 14), Brushes.Black, X, 10, New StringFormat())
+                ev.Graphics.DrawString("HMC4000模块配置清单", TitleFont, Brushes.Black, X, 10, New StringFormat())
             Else
-                ev.Graphics.DrawString("RPU560模块配置清单", New Font("Arial", 14), Brushes.Black, X, 10, New StringFormat())
+                ev.Graphics.DrawString("RPU560模块配置清单", TitleFont, Brushes.Black, X, 10, New StringFormat())
             End If
 
-            ev.Graphics.DrawString("第" & PageNum & "页  共" & Lines & "页", New Font("Arial", 10), Brushes.Black, ev.MarginBounds.Width - 100, 30, New StringFormat())
+            ev.Graphics.DrawString("第" & PageNum & "页  共" & Lines & "页", printFont, Brushes.Black, ev.MarginBounds.Width - 100, 30, New StringFormat())
         Else
 
 
             If Mid(InitValue(0), 1, 7) = "HMC4000" Then
-                ev.Graphics.DrawString("HMC4000 Configuration", New Font("Arial", 14), Brushes.Black, X, 10, New StringFormat())
+                ev.Graphics.DrawString("HMC4000 Configuration", TitleFont, Brushes.Black, X, 10, New StringFormat())
             Else
-                ev.Graphics.DrawString("RPU560 Configuration", New Font("Arial", 14), Brushes.Black, X, 10, New StringFormat())
+                ev.Graphics.DrawString("RPU560 Configuration", TitleFont, Brushes.Black, X, 10, New StringFormat())
             End If
 
-            ev.Graphics.DrawString("Page " & PageNum & "of " & Lines, New Font("Arial", 10), Brushes.Black, ev.MarginBounds.Width - 100, 30, New StringFormat())
+            ev.Graphics.DrawString("Page " & PageNum & "of " & Lines, printFont, Brushes.Black, ev.MarginBounds.Width - 100, 30, New StringFormat())
         End If
+        TitleFont.Dispose()
         While i < BaseNum
             strLine = streamToPrint.ReadLine()
             If strLine Is Nothing Then

@@ -54,9 +54,9 @@ Partial Public Class FrmMain
                 ' (version and type). Without one, only the type field is skipped.
                 If Ver > 0 Then FileIndex += 1
                 FileClose(No)
-                ' Loading goes on only when the currently selected type starts with HMC4000. The
-                ' type read from the file then replaces it.
-                If Mid(InitValue(0), 1, 7) = "HMC4000" Then
+                ' Loading goes on only when the type read from the file starts with HMC4000. It
+                ' then replaces the currently selected type.
+                If Mid(ContorlType, 1, 7) = "HMC4000" Then
                     InitValue(0) = ContorlType
 
                     No = FreeFile()
@@ -457,7 +457,7 @@ Partial Public Class FrmMain
         ' Val reads the leading number, so "12x" gives 12. Values outside 1 to 254, including
         ' non-numeric text (Val 0), fall back to 1, and the box is rewritten with the result.
         ModAddr = IIf(Val(ToolStripTextBox3.Text) > 254 Or Val(ToolStripTextBox3.Text) < 1, 1, Val(ToolStripTextBox3.Text))
-        If ToolStripTextBox3.Text <> Str(ModAddr) Then ToolStripTextBox3.Text = ModAddr
+        If ToolStripTextBox3.Text <> CStr(ModAddr) Then ToolStripTextBox3.Text = ModAddr
     End Sub
     Public Sub ComCheck()
         ' Errors are skipped and the next statement runs.
@@ -500,7 +500,7 @@ Partial Public Class FrmMain
 
     Private Sub 端口UToolStripMenuItem_DropDownItemClicked_Click(sender As Object, e As EventArgs) Handles 端口UToolStripMenuItem.DropDownItemClicked
         Dim eIndex As Byte = 0
-        For eIndex = 0 To 端口UToolStripMenuItem.DropDownItems.Count
+        For eIndex = 0 To 端口UToolStripMenuItem.DropDownItems.Count - 1
             If 端口UToolStripMenuItem.DropDownItems(eIndex).Selected Then ToolStripSplitButton1.SelectedIndex = eIndex : Exit Sub
         Next
 

@@ -646,12 +646,12 @@ Module HMC4000MainF
         End If
         ReDim EventLog(EventLen - 1, 4)
         rAddr = 0
-        ' Records are four words each, starting at 24578. Below 99 records, or when SetLogAddr is
-        ' 0, slots are read from the highest down; for example, 3 records are read at 24586,
-        ' 24582, then 24578.
+        ' Slots are four words apart, starting at 24578, and each read takes five words, the fifth
+        ' giving the value column. Below 99 records, or when SetLogAddr is 0, slots are read from
+        ' the highest down; for example, 3 records are read at 24586, 24582, then 24578.
         If EventLen < 99 Then
             For i = 1 To EventLen
-                If Not ReadWriteData(ModAddr, 3, 24576 + (ONELOGNUM * (EventLen - i)) + 2, 4, 0) Then Return False
+                If Not ReadWriteData(ModAddr, 3, 24576 + (ONELOGNUM * (EventLen - i)) + 2, 5, 0) Then Return False
                 FrmMain.ToolStripProgressBar1.Value = i * 100 \ EventLen
                 ' The high byte of the first word is passed to AlarmLogName with the low byte, and
                 ' a high byte of 1 marks a stop alarm.
@@ -677,7 +677,7 @@ Module HMC4000MainF
             If SetLogAddr = 0 Then
                 For i = 1 To EventLen
 
-                    If Not ReadWriteData(ModAddr, 3, 24576 + (ONELOGNUM * (EventLen - i)) + 2, 4, 0) Then Return False
+                    If Not ReadWriteData(ModAddr, 3, 24576 + (ONELOGNUM * (EventLen - i)) + 2, 5, 0) Then Return False
                     FrmMain.ToolStripProgressBar1.Value = i * 100 \ EventLen
                     Tempi = InData(0) \ &H100
                     If Tempi = 1 Then
@@ -698,7 +698,7 @@ Module HMC4000MainF
                 ' Otherwise, slots SetLogAddr-1 down to 0 are read first, then slots SetLogAddr up
                 ' to EventLen-1 in ascending order.
                 For i = 1 To SetLogAddr
-                    If Not ReadWriteData(ModAddr, 3, 24576 + (ONELOGNUM * (SetLogAddr - i)) + 2, 4, 0) Then Return False
+                    If Not ReadWriteData(ModAddr, 3, 24576 + (ONELOGNUM * (SetLogAddr - i)) + 2, 5, 0) Then Return False
                     FrmMain.ToolStripProgressBar1.Value = i * 100 \ EventLen
                     Tempi = InData(0) \ &H100
                     If Tempi = 1 Then
@@ -718,7 +718,7 @@ Module HMC4000MainF
 
                 For i = SetLogAddr + 1 To EventLen
 
-                    If Not ReadWriteData(ModAddr, 3, 24576 + (ONELOGNUM * (i - 1)) + 2, 4, 0) Then Return False
+                    If Not ReadWriteData(ModAddr, 3, 24576 + (ONELOGNUM * (i - 1)) + 2, 5, 0) Then Return False
                     FrmMain.ToolStripProgressBar1.Value = i * 100 \ EventLen
                     Tempi = InData(0) \ &H100
                     If Tempi = 1 Then

@@ -8,7 +8,9 @@ Partial Public Class LcdForm
         cmdx = 159
         cmdy = 52
         ' Text is drawn at the fixed pixel position 159,52, whatever the form's size.
-        e.Graphics.DrawString("Please Select ContorlType", New Font("Arail", 15, FontStyle.Bold), New SolidBrush(Color.Red), cmdx, cmdy)
+        Using LcdFont As New Font("Arail", 15, FontStyle.Bold)
+            e.Graphics.DrawString("Please Select ContorlType", LcdFont, Brushes.Red, cmdx, cmdy)
+        End Using
 
     End Sub
 

@@ -41,6 +41,15 @@ Public Class FileTests
         Harness.Answer(Path, DialogResult.OK)
         f.OpenToolStripMenuItem.PerformClick()
         Assert.Equal({HMC4000.Common.Info(HMC4000.ParaSet.info_Text.打开文件时出错)}, Harness.Seen)
+
+        ' A file of another controller type is refused, and the selected type stays.
+        Dim Type As String = HMC4000.Define.InitValue(0)
+        IO.File.WriteAllText(Path, "File version = Ver1.0.1.4" & vbNewLine & "控制器型号 = RPU560" & vbNewLine & HMC4000.Define.GetName(0) & " = 5" & vbNewLine)
+        Harness.Seen.Clear()
+        Harness.Answer(Path, DialogResult.OK)
+        f.OpenToolStripMenuItem.PerformClick()
+        Assert.Equal({HMC4000.Common.Info(HMC4000.ParaSet.info_Text.文件类型错误)}, Harness.Seen)
+        Assert.Equal(Type, HMC4000.Define.InitValue(0))
     End Sub
 
     <Fact>

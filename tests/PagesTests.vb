@@ -18,15 +18,15 @@ Public Class PagesTests
     <Fact>
     Public Sub EventLogReadsAndClears()
         ' Slot 2 (read first): stop alarm 3 on 2024-05-12 08:30:15; slot 1: code 5 on 2024-06-07 09:05:40; slot 0: empty.
-        Dim Main = Connect("24576=3" & vbLf & "24586=259" & vbLf & "24587=6149" & vbLf & "24588=3080" & vbLf & "24589=7695" & vbLf &
+        Dim Main = Connect("24576=3" & vbLf & "24586=259" & vbLf & "24587=6149" & vbLf & "24588=3080" & vbLf & "24589=7695" & vbLf & "24590=11265" & vbLf &
                            "24582=5" & vbLf & "24583=6150" & vbLf & "24584=1801" & vbLf & "24585=1320")
         Dim Page As HMC4000.Frm_Display_Event = Main.fr
         Page.Button1.PerformClick()
         Assert.True(Harness.PumpUntil(Function() Not HMC4000.Define.ComCmd.ReadEventLog, 10000))
         Dim Rows = Page.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value))).ToArray()
-        ' The value is the fifth word ReadAlarmlog finds in InData: register 20 of the last poll, bytes swapped.
-        Assert.Equal({HMC4000.Common.Info(HMC4000.info_Text.停机报警) & "|" & HMC4000.Common.AlarmLogName(1, 3) & "|513|2024-05-12|08:30:15",
-                      " |" & HMC4000.Common.AlarmLogName(0, 5) & "|513|2024-06-07|09:05:40"}, Rows)
+        ' The value is the fifth word read, the one after the slot, bytes swapped: 24590 = 11265 for slot 2, 24586 = 259 for slot 1.
+        Assert.Equal({HMC4000.Common.Info(HMC4000.info_Text.停机报警) & "|" & HMC4000.Common.AlarmLogName(1, 3) & "|300|2024-05-12|08:30:15",
+                      " |" & HMC4000.Common.AlarmLogName(0, 5) & "|769|2024-06-07|09:05:40"}, Rows)
 
         For Each Password In {"wrong", HMC4000.Define.InitValue(5)}
             HMC4000.Define.OperatePower = 0
