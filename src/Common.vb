@@ -12,7 +12,7 @@ Module Common
     Public Language_C(), Language_E(), AlarmType_C(), AlarmType_E(), Input_C(), Input_E(), InputRanage_C(), InputRanage_E(), InputAv_C(), InputAv_E(), Output_C(), Output_E(), OutputAv_C(), OutputAv_E(), LED_C(), LED_E(), GOV_C(), GOV_E(), AVR_C(), AVR_E(), GOV_ADJ_C(), GOV_ADJ_E(), AVR_ADJ_C(), AVR_ADJ_E() As String
 
     Public Function Info(ByVal Index As info_Text) As String
-        If InitValue(1) = 0 Then Return Words_C(Index)
+        If InitValue(1) = Language.简体中文 Then Return Words_C(Index)
         Return Words_E(Index)
     End Function
 
@@ -100,7 +100,7 @@ Module Common
     '记录代码的名称；代码 0 为空记录，返回 ""
     Public Function AlarmLogName(ByVal Kind As Byte, ByVal Code As Byte) As String
         If Code = 0 Then Return ""
-        If InitValue(1) = 0 Then Return "故障 " & Code
+        If InitValue(1) = Language.简体中文 Then Return "故障 " & Code
         Return "Fault " & Code
     End Function
 

@@ -83,7 +83,7 @@ Module Communication
     '读取全部组态数据到InData(0~558)，地址分块与WriteConfig相同，每次最多读125个
     '返回：读取成功返回True,否则为False
     Public Function ReadModConfig() As Boolean
-        Dim Block(,) As Integer = {{0, 4096}, {14, 4352}, {63, 4864}, {203, 5888}, {245, 6144}, {275, 4608}, {286, 8448}, {339, 32768}, {449, 36864}, {559, 0}}
+        Dim Block(,) As Integer = {{0, 4096}, {HMC4000_PY1, 4352}, {HMC4000_PY2, 4864}, {HMC4000_PY3, 5888}, {HMC4000_PY4, 6144}, {HMC4000_PY5, 4608}, {HMC4000_PY6, 8448}, {HMC4000_PYStrStart, 32768}, {HMC4000_PYStrStart_US, 36864}, {HMC4000_PYMAX, 0}}
         Dim i, j As Integer
 
         FrmMain.ToolStripProgressBar1.Value = 0
@@ -91,7 +91,7 @@ Module Communication
             For j = Block(i, 0) To Block(i + 1, 0) - 1 Step 125
                 If Not ReadWriteData(ModAddr, 3, Block(i, 1) + j - Block(i, 0), Math.Min(125, Block(i + 1, 0) - j), j) Then Return False
             Next
-            FrmMain.ToolStripProgressBar1.Value = Block(i + 1, 0) * 30 \ 559
+            FrmMain.ToolStripProgressBar1.Value = Block(i + 1, 0) * 30 \ HMC4000_PYMAX
         Next
         Return True
     End Function

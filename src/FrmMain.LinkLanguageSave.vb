@@ -118,7 +118,7 @@ Partial Public Class FrmMain
 
             ' The alarm banner only applies to ContorlType 0 to 3. Bit 1 (shutdown) is tested
             ' before bit 2 (warning), so a shutdown alarm hides any warning.
-            If ContorlType = 1 Or ContorlType = 0 Or ContorlType = 3 Or ContorlType = 2 Then
+            If ContorlType = HMC4000CAN Or ContorlType = HMC4000MPU Or ContorlType = HMC4000M_CAN Or ContorlType = HMC4000M_MPU Then
 
                 If BitDataN(BitData(0), 1) Then
                     ss = ToolStripStatusLabel6
@@ -156,9 +156,9 @@ Partial Public Class FrmMain
 
         Dim FilePathbird As String = ""
         ' Language index 0 opens the Chinese help. Any other value opens the English file.
-        If InitValue(1) = 0 Then
+        If InitValue(1) = Language.简体中文 Then
             FilePathbird = Application.StartupPath + "\Help_CN.chm"
-        ElseIf InitValue(1) = 1 Then
+        ElseIf InitValue(1) = Language.英文 Then
             FilePathbird = Application.StartupPath + "\Help_US.chm"
         Else
             FilePathbird = Application.StartupPath + "\Help_US.chm"
@@ -211,7 +211,7 @@ Partial Public Class FrmMain
             ' Without LFlag only the labels are switched. With LFlag the open form is closed and
             ' the config strings are swapped as well.
             If Not LFlag Then
-                InitValue(1) = 0
+                InitValue(1) = Language.简体中文
 
                 ' Only these four model names rebuild the tree. Any other model keeps the current
                 ' tree.
@@ -234,13 +234,13 @@ Partial Public Class FrmMain
                 ' changes, because InitValue(1) picks the target array. Reordering these steps
                 ' would overwrite the wrong language's copy.
                 For i = 0 To 10
-                    If InitValue(1) = 0 Then
+                    If InitValue(1) = Language.简体中文 Then
                         Config_string_define_CN(i) = Config_string_define(i)
                     Else
                         Config_string_define_US(i) = Config_string_define(i)
                     End If
                 Next
-                InitValue(1) = 0
+                InitValue(1) = Language.简体中文
 
                 If InitValue(0) = "HMC4000CAN" Then
                     TreeLanguage()
@@ -320,7 +320,7 @@ Partial Public Class FrmMain
             简体中文ToolStripMenuItem.Checked = False
             Button3.Image = My.Resources.E_tools
             If Not LFlag Then
-                InitValue(1) = 1
+                InitValue(1) = Language.英文
                 If InitValue(0) = "HMC4000CAN" Then
                     TreeLanguage()
                 ElseIf InitValue(0) = "HMC4000MPU" Then
@@ -336,13 +336,13 @@ Partial Public Class FrmMain
                 Dim i As Integer
                 Dim i1 As Integer
                 For i = 0 To 10
-                    If InitValue(1) = 0 Then
+                    If InitValue(1) = Language.简体中文 Then
                         Config_string_define_CN(i) = Config_string_define(i)
                     Else
                         Config_string_define_US(i) = Config_string_define(i)
                     End If
                 Next
-                InitValue(1) = 1
+                InitValue(1) = Language.英文
                 If InitValue(0) = "HMC4000CAN" Then
                     TreeLanguage()
                 ElseIf InitValue(0) = "HMC4000MPU" Then
@@ -422,7 +422,7 @@ Partial Public Class FrmMain
             fr.Enabled = True
             String_To_IndataConfig()
             Print(Freefilenum, "File version = Ver" & ContorlSoftVerStr & vbNewLine)
-            If InitValue(1) = 0 Then
+            If InitValue(1) = Language.简体中文 Then
                 Print(Freefilenum, "控制器型号 = " & InitValue(0) & vbNewLine)
             Else
                 Print(Freefilenum, "Controller Type = " & InitValue(0) & vbNewLine)
@@ -431,12 +431,12 @@ Partial Public Class FrmMain
                 ' Indexes 0-338 are numeric values. Indexes 339-349 are the 11 Chinese strings and
                 ' 350-360 the 11 English ones. Example: i = 352 gives Config_string_define_US(2).
                 For i = 0 To 360
-                    If i < 339 Then
+                    If i < HMC4000_PYStrStart Then
                         Print(Freefilenum, GetName(i) & " = " & CStr(IndataConfig(i)) & vbNewLine)
                     ElseIf i < 350 Then
-                        Print(Freefilenum, GetName(i) & " = " & Config_string_define_CN(i - 339) & vbNewLine)
+                        Print(Freefilenum, GetName(i) & " = " & Config_string_define_CN(i - HMC4000_PYStrStart) & vbNewLine)
                     ElseIf i < 361 Then
-                        Print(Freefilenum, GetName(i) & " = " & Config_string_define_US(i - 339 - 11) & vbNewLine)
+                        Print(Freefilenum, GetName(i) & " = " & Config_string_define_US(i - HMC4000_PYStrStart - 11) & vbNewLine)
                     End If
 
                 Next
@@ -487,7 +487,7 @@ Partial Public Class FrmMain
             If (MDFile.ShowDialog() = Windows.Forms.DialogResult.OK) Then   'ShowDiaLog()选择确定
                 s_text = fr.Text
 
-                ToolStripLabel4.Text = IIf(InitValue(1) = 1, "Config File:", "配置文件：")
+                ToolStripLabel4.Text = IIf(InitValue(1) = Language.英文, "Config File:", "配置文件：")
                 ToolStripLabel4.Visible = True
 
                 ToolStripTextBox4.Text = (MDFile.FileName)
@@ -509,7 +509,7 @@ Partial Public Class FrmMain
     Public Sub TreeLanguage()
         ' Mono's Clear would select another node and run AfterSelect on the half-cleared tree.
         TreeView1.SelectedNode = Nothing
-        If InitValue(1) = 0 Then
+        If InitValue(1) = Language.简体中文 Then
             TreeView1.Nodes.Clear()
             TreeView1.BeginUpdate()
             TreeView1.Nodes.Add("模块配置")
@@ -568,7 +568,7 @@ Partial Public Class FrmMain
                 TreeView1.Nodes(2).Nodes.Add("数据校准")
             End If
 
-        ElseIf InitValue(1) = 1 Then
+        ElseIf InitValue(1) = Language.英文 Then
             TreeView1.Nodes.Clear()
             TreeView1.Nodes.Add("Edit Config")
             With TreeView1.Nodes(0).Nodes

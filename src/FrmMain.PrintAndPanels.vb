@@ -29,9 +29,9 @@ Partial Public Class FrmMain
             fr.Enabled = True
 
 
-            ' InitValue(1) = 0 selects the Chinese texts here and in every lookup below; any other
-            ' value selects English.
-            If InitValue(1) = 0 Then
+            ' InitValue(1) = Language.简体中文 selects the Chinese texts here and in every lookup
+            ' below; any other value selects English.
+            If InitValue(1) = Language.简体中文 Then
                 Print(FileNumTemp, "控制器型号=" + InitValue(0) + vbCrLf)
             Else
                 Print(FileNumTemp, "Controller Type=" + InitValue(0) + vbCrLf)
@@ -67,7 +67,7 @@ Partial Public Class FrmMain
                         Case 1, 4, 8, 12, 16, 20, 24, 28, 32, 36, 40, 44, 48, 52, 56, 76, 79, 83, 87, 91, 95, 99, 103, 107, 111, 115, 119, 123, 127, 133, 137, 141, 145, 149, 153, 157, 161, 165, 169, 173, 177, 181, 191, 194, 197, 213, 216, 219, 222, 225, 228
                             ' Values other than 0 or 1 keep the plain number set before the
                             ' Select.
-                            If InitValue(1) = 0 Then
+                            If InitValue(1) = Language.简体中文 Then
                                 If IndataConfig(Hold_i) = 0 Then
                                     info = GetName(Hold_i) + "=" + "不使能"
                                 ElseIf IndataConfig(Hold_i) = 1 Then
@@ -82,91 +82,91 @@ Partial Public Class FrmMain
                             End If
 
                         Case 207
-                            If InitValue(1) = 0 Then
+                            If InitValue(1) = Language.简体中文 Then
                                 info = GetName(Hold_i) + "=" + Language_C(IndataConfig(Hold_i))
                             Else
                                 info = GetName(Hold_i) + "=" + Language_E(IndataConfig(Hold_i))
                             End If
 
                         Case 447
-                            If InitValue(1) = 0 Then
+                            If InitValue(1) = Language.简体中文 Then
                                 info = GetName(Hold_i) + "=" + GOV_C(IndataConfig(Hold_i))
                             Else
                                 info = GetName(Hold_i) + "=" + GOV_E(IndataConfig(Hold_i))
                             End If
 
                         Case 455
-                            If InitValue(1) = 0 Then
+                            If InitValue(1) = Language.简体中文 Then
                                 info = GetName(Hold_i) + "=" + AVR_C(IndataConfig(Hold_i))
                             Else
                                 info = GetName(Hold_i) + "=" + AVR_E(IndataConfig(Hold_i))
                             End If
 
                         Case 479
-                            If InitValue(1) = 0 Then
+                            If InitValue(1) = Language.简体中文 Then
                                 info = GetName(Hold_i) + "=" + GOV_ADJ_C(IndataConfig(Hold_i))
                             Else
                                 info = GetName(Hold_i) + "=" + GOV_ADJ_E(IndataConfig(Hold_i))
                             End If
 
                         Case 480
-                            If InitValue(1) = 0 Then
+                            If InitValue(1) = Language.简体中文 Then
                                 info = GetName(Hold_i) + "=" + AVR_ADJ_C(IndataConfig(Hold_i))
                             Else
                                 info = GetName(Hold_i) + "=" + AVR_ADJ_E(IndataConfig(Hold_i))
                             End If
 
                         Case 7, 11, 15, 19, 23, 27, 31, 35, 39, 43, 47, 51, 55, 59, 82, 86, 90, 94, 98, 102, 106, 110, 114, 118, 122, 126, 128, 136, 140, 144, 148, 152, 156, 160, 164, 168, 172, 176, 180, 184, 215, 218, 221, 224, 227, 230, 232, 247, 262, 277, 292, 307, 322, 337, 352, 367, 381, 385, 389, 393, 397, 401, 405, 409, 413, 417, 421, 425, 429, 433, 437
-                            If InitValue(1) = 0 Then
+                            If InitValue(1) = Language.简体中文 Then
                                 info = GetName(Hold_i) + "=" + AlarmType_C(IndataConfig(Hold_i))
                             Else
                                 info = GetName(Hold_i) + "=" + AlarmType_E(IndataConfig(Hold_i))
                             End If
 
                         Case 234, 249, 264, 279, 294, 309, 324, 339, 354, 369, 527, 532, 537, 542, 547, 552, 557, 562, 567, 572, 577, 582, 587, 592, 597, 602, 607, 612, 617, 622, 627, 632, 637, 642, 647, 652, 657, 662, 667, 672, 677, 682
-                            If InitValue(1) = 0 Then
+                            If InitValue(1) = Language.简体中文 Then
                                 info = GetName(Hold_i) + "=" + AlarmType_C(IndataConfig(Hold_i))
                             Else
                                 info = GetName(Hold_i) + "=" + AlarmType_E(IndataConfig(Hold_i))
                             End If
 
                         Case 231, 246, 261, 276, 291, 306, 321, 336, 351, 366, 524, 529, 534, 539, 544, 549, 554, 559, 564, 569, 574, 579, 584, 589, 594, 599, 604, 609, 614, 619, 624, 629, 634, 639, 644, 649, 654, 659, 664, 669, 674, 679
-                            If InitValue(1) = 0 Then
+                            If InitValue(1) = Language.简体中文 Then
                                 info = GetName(Hold_i) + "=" + Input_C(IndataConfig(Hold_i))
                             Else
                                 info = GetName(Hold_i) + "=" + Input_E(IndataConfig(Hold_i))
                             End If
 
                         Case 525, 530, 535, 540, 545, 550, 555, 560, 565, 570, 575, 580, 585, 590, 595, 600, 605, 610, 615, 620, 625, 630, 635, 640, 645, 650, 655, 660, 665, 670, 675, 680
-                            If InitValue(1) = 0 Then
+                            If InitValue(1) = Language.简体中文 Then
                                 info = GetName(Hold_i) + "=" + InputAv_C(IndataConfig(Hold_i))
                             Else
                                 info = GetName(Hold_i) + "=" + InputAv_E(IndataConfig(Hold_i))
                             End If
 
                         Case 233, 248, 263, 278, 293, 308, 323, 338, 353, 368, 526, 531, 536, 541, 546, 551, 556, 561, 566, 571, 576, 581, 586, 591, 596, 601, 606, 611, 616, 621, 626, 631, 636, 641, 646, 651, 656, 661, 666, 671, 676, 681
-                            If InitValue(1) = 0 Then
+                            If InitValue(1) = Language.简体中文 Then
                                 info = GetName(Hold_i) + "=" + InputRanage_C(IndataConfig(Hold_i))
                             Else
                                 info = GetName(Hold_i) + "=" + InputRanage_E(IndataConfig(Hold_i))
                             End If
 
                         Case 382, 386, 390, 394, 398, 402, 406, 410, 414, 418, 422, 426, 430, 434, 438, 685, 689, 693, 697, 701, 705, 709, 713, 717, 721, 725, 729, 733, 737, 741, 745, 749, 753, 757, 761, 765, 769, 773, 777, 781, 785, 789, 793, 797, 801, 805, 809, 813, 817, 821, 825, 829, 833, 837, 841, 845, 849, 853, 857, 861, 865, 869, 873, 877, 881, 885, 889, 893, 897, 901, 905, 909, 913, 917, 921, 925, 929, 933, 937
-                            If InitValue(1) = 0 Then
+                            If InitValue(1) = Language.简体中文 Then
                                 info = GetName(Hold_i) + "=" + Output_C(IndataConfig(Hold_i))
                             Else
                                 info = GetName(Hold_i) + "=" + Output_E(IndataConfig(Hold_i))
                             End If
 
                         Case 684, 688, 692, 696, 700, 704, 708, 712, 716, 720, 724, 728, 732, 736, 740, 744, 748, 752, 756, 760, 764, 768, 772, 776, 780, 784, 788, 792, 796, 800, 804, 808, 812, 816, 820, 824, 828, 832, 836, 840, 844, 848, 852, 856, 860, 864, 868, 872, 876, 880, 884, 888, 892, 896, 900, 904, 908, 912, 916, 920, 924, 928, 932, 936
-                            If InitValue(1) = 0 Then
+                            If InitValue(1) = Language.简体中文 Then
                                 info = GetName(Hold_i) + "=" + OutputAv_C(IndataConfig(Hold_i))
                             Else
                                 info = GetName(Hold_i) + "=" + OutputAv_E(IndataConfig(Hold_i))
                             End If
 
                         Case 814, 818, 822, 826, 830, 834, 838, 842, 846, 850, 854, 858, 862, 866, 870, 874, 878, 882, 886, 890, 894, 898, 902, 906, 910, 914, 918, 922, 926, 930, 934, 938
-                            If InitValue(1) = 0 Then
+                            If InitValue(1) = Language.简体中文 Then
                                 info = GetName(Hold_i) + "=" + LED_C(IndataConfig(Hold_i))
                             Else
                                 info = GetName(Hold_i) + "=" + LED_E(IndataConfig(Hold_i))
@@ -215,7 +215,7 @@ Partial Public Class FrmMain
             PageNum = 0
 
             If Mid(InitValue(0), 1, 7) = "HMC4000" Then
-                If InitValue(1) = 0 Then
+                If InitValue(1) = Language.简体中文 Then
 
                     pd.DocumentName = "HMC4000模块配置清单"
 
@@ -224,7 +224,7 @@ Partial Public Class FrmMain
                 End If
 
             Else
-                If InitValue(1) = 0 Then
+                If InitValue(1) = Language.简体中文 Then
 
                     pd.DocumentName = "RPU560模块配置清单"
 
@@ -284,7 +284,7 @@ Partial Public Class FrmMain
         PageNum += 1
         Dim TitleFont As New Font("Arial", 14)
 
-        If InitValue(1) = 0 Then
+        If InitValue(1) = Language.简体中文 Then
 
             If Mid(InitValue(0), 1, 7) = "HMC4000" Then
                 ev.Graphics.DrawString("HMC4000模块配置清单", TitleFont, Brushes.Black, X, 10, New StringFormat())

@@ -31,7 +31,7 @@ Partial Public Class FrmMain
             Dim Filename As String = OpenDialog.FileName
             ToolStripTextBox4.Text = Filename
             ToolStripTextBox4.Visible = True
-            ToolStripLabel4.Text = IIf(InitValue(1) = 1, "Config File:", "配置文件：")
+            ToolStripLabel4.Text = IIf(InitValue(1) = Language.英文, "Config File:", "配置文件：")
             ToolStripLabel4.Visible = True
             Try
                 No = FreeFile()
@@ -74,12 +74,12 @@ Partial Public Class FrmMain
                                 If iIndex = 283 And VerNo < 1005 Then
                                     IndataConfig(iIndex) = LTrim(mStr)
                                     iIndex = 285
-                                ElseIf iIndex < 339 Then
+                                ElseIf iIndex < HMC4000_PYStrStart Then
                                     IndataConfig(iIndex) = LTrim(mStr)
-                                ElseIf iIndex < 339 + 11 Then
-                                    Config_string_define_CN(iIndex - 339) = LTrim(mStr)
-                                ElseIf iIndex < 339 + 11 + 11 Then
-                                    Config_string_define_US(iIndex - 339 - 11) = LTrim(mStr)
+                                ElseIf iIndex < HMC4000_PYStrStart + 11 Then
+                                    Config_string_define_CN(iIndex - HMC4000_PYStrStart) = LTrim(mStr)
+                                ElseIf iIndex < HMC4000_PYStrStart + 11 + 11 Then
+                                    Config_string_define_US(iIndex - HMC4000_PYStrStart - 11) = LTrim(mStr)
                                 End If
                                 ' This layout lacks entries 224 to 235. They get fixed values (20
                                 ' at 228 and 234, 0 elsewhere), and the next file value lands at
@@ -114,12 +114,12 @@ Partial Public Class FrmMain
                                 ElseIf iIndex = 283 And VerNo < 1005 Then
                                     IndataConfig(iIndex) = LTrim(mStr)
                                     iIndex = 285
-                                ElseIf iIndex < 339 Then
+                                ElseIf iIndex < HMC4000_PYStrStart Then
                                     IndataConfig(iIndex) = LTrim(mStr)
-                                ElseIf iIndex < 339 + 11 Then
-                                    Config_string_define_CN(iIndex - 339) = LTrim(mStr)
-                                ElseIf iIndex < 339 + 11 + 11 Then
-                                    Config_string_define_US(iIndex - 339 - 11) = LTrim(mStr)
+                                ElseIf iIndex < HMC4000_PYStrStart + 11 Then
+                                    Config_string_define_CN(iIndex - HMC4000_PYStrStart) = LTrim(mStr)
+                                ElseIf iIndex < HMC4000_PYStrStart + 11 + 11 Then
+                                    Config_string_define_US(iIndex - HMC4000_PYStrStart - 11) = LTrim(mStr)
                                 End If
                                 iIndex += 1
                             Else
@@ -133,7 +133,7 @@ Partial Public Class FrmMain
                     ' Copies the 11 string defines (0 to 10) in the current language; InitValue(1)
                     ' is 0 for Chinese.
                     Do
-                        If InitValue(1) = 0 Then
+                        If InitValue(1) = Language.简体中文 Then
                             Config_string_define(iIndex) = Config_string_define_CN(iIndex)
                         Else
                             Config_string_define(iIndex) = Config_string_define_US(iIndex)
@@ -205,76 +205,76 @@ Partial Public Class FrmMain
 
     End Sub
     Public Sub TreeViewEvents(ByVal TextStr As String)
-        ' Tags below 1114112 (&H110000) are configuration pages, whose title shows the configured
+        ' Tags below &H110000 are configuration pages, whose title shows the configured
         ' type. Other pages keep the previous type only while communication works, ContorlType is
         ' 0 to 3 and RealTimeData(29) is 0 to 3. Otherwise they show "Type is checking".
-        If Tag_treeview < 1114112 Then
+        If Tag_treeview < &H110000 Then
             ContorlTypeStr = InitValue(0)
         ElseIf ComData_Err Or Com_Err Then
-            ContorlTypeStr = IIf(InitValue(1) = 0, "型号检测中", "Type is checking ")
-        ElseIf ContorlType = 1 Or ContorlType = 0 Or ContorlType = 3 Or ContorlType = 2 Then
-            If RealTimeData(29) = 1 Then
-            ElseIf RealTimeData(29) = 3 Then
-            ElseIf RealTimeData(29) = 0 Then
-            ElseIf RealTimeData(29) = 2 Then
+            ContorlTypeStr = IIf(InitValue(1) = Language.简体中文, "型号检测中", "Type is checking ")
+        ElseIf ContorlType = HMC4000CAN Or ContorlType = HMC4000MPU Or ContorlType = HMC4000M_CAN Or ContorlType = HMC4000M_MPU Then
+            If RealTimeData(29) = HMC4000CAN Then
+            ElseIf RealTimeData(29) = HMC4000M_CAN Then
+            ElseIf RealTimeData(29) = HMC4000MPU Then
+            ElseIf RealTimeData(29) = HMC4000M_MPU Then
             Else
-                ContorlTypeStr = IIf(InitValue(1) = 0, "型号检测中", "Type is checking ")
+                ContorlTypeStr = IIf(InitValue(1) = Language.简体中文, "型号检测中", "Type is checking ")
             End If
         Else
-            ContorlTypeStr = IIf(InitValue(1) = 0, "型号检测中", "Type is checking ")
+            ContorlTypeStr = IIf(InitValue(1) = Language.简体中文, "型号检测中", "Type is checking ")
         End If
 
         Select Case Tag_treeview
-            Case 1048576
+            Case &H100000
                 fr = Frm_StateDelay
-            Case 1052672
+            Case &H101000
                 fr = Frm_Engine
-            Case 1052928
+            Case &H101100
                 fr = Frm_Engine_Speed
-            Case 1053184
+            Case &H101200
                 fr = Frm_Bat
-            Case 1056768
+            Case &H102000
                 ' The four sensor pages share Frm_Sensor1. Sensor_Frm_Num selects the sensor, and
                 ' the group box caption is relabelled to match.
                 fr = Frm_Sensor1 : Sensor_Frm_Num = 1 '扩展模拟量输入
                 With Frm_Sensor1
-                    If InitValue(1) = 0 Then .GroupBox1.Text = "水温" Else .GroupBox1.Text = "Water Temperature"
+                    If InitValue(1) = Language.简体中文 Then .GroupBox1.Text = "水温" Else .GroupBox1.Text = "Water Temperature"
                 End With
-            Case 1057024
+            Case &H102100
                 fr = Frm_Sensor1 : Sensor_Frm_Num = 2 '扩展模拟量输入
                 With Frm_Sensor1
-                    If InitValue(1) = 0 Then .GroupBox1.Text = "油压" Else .GroupBox1.Text = "Oil Pressure"
+                    If InitValue(1) = Language.简体中文 Then .GroupBox1.Text = "油压" Else .GroupBox1.Text = "Oil Pressure"
                 End With
-            Case 1057280
+            Case &H102200
                 fr = Frm_Sensor1 : Sensor_Frm_Num = 3 '扩展模拟量输入
                 With Frm_Sensor1
-                    If InitValue(1) = 0 Then .GroupBox1.Text = "可编程传感器1" Else .GroupBox1.Text = "Config Sensor 1"
+                    If InitValue(1) = Language.简体中文 Then .GroupBox1.Text = "可编程传感器1" Else .GroupBox1.Text = "Config Sensor 1"
                 End With
-            Case 1057536
+            Case &H102300
                 fr = Frm_Sensor1 : Sensor_Frm_Num = 4 '扩展模拟量输入
                 With Frm_Sensor1
-                    If InitValue(1) = 0 Then .GroupBox1.Text = "可编程传感器2" Else .GroupBox1.Text = "Config Sensor 2"
+                    If InitValue(1) = Language.简体中文 Then .GroupBox1.Text = "可编程传感器2" Else .GroupBox1.Text = "Config Sensor 2"
                 End With
-            Case 1060864
+            Case &H103000
                 fr = Frm_Gens
-            Case 1061120
+            Case &H103100
                 fr = Frm_Current
 
-            Case 1064960
+            Case &H104000
                 Input_Frm_Num = 1 '扩展开关量
                 fr = Frm_Input
-            Case 1069056
+            Case &H105000
                 Output_Frm_Num = 1
                 fr = Frm_Out_Relay
-            Case 1073152
+            Case &H106000
                 fr = Frm_Module
-            Case 1114112
+            Case &H110000
                 fr = Frm_Display_MC
-            Case 1118208
+            Case &H111000
                 fr = Frm_Display_Event
-            Case 1179648
+            Case &H120000
                 fr = Frm_Calibrate_DateTime
-            Case 1183744
+            Case &H121000
                 fr = Frm_Calibrate_VoltCurrent
             Case Else
                 Exit Sub
@@ -336,20 +336,20 @@ Partial Public Class FrmMain
                     TreeView1.Nodes(2).Remove()
                     TreeView1.SelectedNode = TreeView1.Nodes(1)
                 Else
-                    If InitValue(1) = 0 Then
+                    If InitValue(1) = Language.简体中文 Then
                         TreeView1.Nodes(2).Nodes.Add("数据校准")
                     Else
                         TreeView1.Nodes(2).Nodes.Add("Data Adjust")
                     End If
                     ' For RPU560, Data Adjust is the only child. Other types keep the date/time
-                    ' page (1179648) at child 0, and Data Adjust (1183744) becomes child 1.
+                    ' page (&H120000) at child 0, and Data Adjust (&H121000) becomes child 1.
                     If InitValue(0) = "RPU560" Then
-                        TreeView1.Nodes(2).Tag = 1183744
-                        TreeView1.Nodes(2).Nodes(0).Tag = 1183744
+                        TreeView1.Nodes(2).Tag = &H121000
+                        TreeView1.Nodes(2).Nodes(0).Tag = &H121000
                         TreeView1.SelectedNode = TreeView1.Nodes(2).Nodes(0)
                     Else
-                        TreeView1.Nodes(2).Tag = 1179648
-                        TreeView1.Nodes(2).Nodes(1).Tag = 1183744
+                        TreeView1.Nodes(2).Tag = &H120000
+                        TreeView1.Nodes(2).Nodes(1).Tag = &H121000
                         TreeView1.SelectedNode = TreeView1.Nodes(2).Nodes(1)
                     End If
                     ' PNodeIndex 2 with ChildIndex 1 marks the unlocked state that AfterSelect
@@ -358,7 +358,7 @@ Partial Public Class FrmMain
                     PNodeIndex = 2
                 End If
             Else
-                If InitValue(1) = 0 Then
+                If InitValue(1) = Language.简体中文 Then
                     TreeView1.Nodes.Add("模块校准")
                     TreeView1.Nodes(2).Nodes.Add("数据校准")
                 Else
@@ -367,8 +367,8 @@ Partial Public Class FrmMain
                 End If
                 ChildIndex = 1
                 PNodeIndex = 2
-                TreeView1.Nodes(2).Tag = 1183744
-                TreeView1.Nodes(2).Nodes(0).Tag = 1183744
+                TreeView1.Nodes(2).Tag = &H121000
+                TreeView1.Nodes(2).Nodes(0).Tag = &H121000
                 TreeView1.SelectedNode = TreeView1.Nodes(2)
             End If
             KeyName = ""
@@ -420,16 +420,16 @@ Partial Public Class FrmMain
         End If
 
         TreeView1.Nodes.Clear()
-        If InitValue(1) = 0 Then
+        If InitValue(1) = Language.简体中文 Then
             中文ToolStripMenuItem.PerformClick()
-        ElseIf InitValue(1) = 1 Then
+        ElseIf InitValue(1) = Language.英文 Then
             英文ToolStripMenuItem.PerformClick()
         End If
         LFlag = True
         ' With no configuration children, a root node is added, the type falls back to HMC4000CAN
         ' and the file box is hidden.
         If TreeView1.Nodes(0).Nodes.Count = 0 Then
-            If InitValue(1) = 0 Then
+            If InitValue(1) = Language.简体中文 Then
                 TreeView1.Nodes.Add("模块配置")
             Else
                 TreeView1.Nodes.Add("Edit Config")

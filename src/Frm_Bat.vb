@@ -4,7 +4,7 @@ Public Class Frm_Bat
     ''' Base index into Define.IndataConfig; each field sits at Start_Add plus an offset, e.g. rated
     ''' voltage at 14 + 25 = 39.
     ''' </summary>
-    Dim Start_Add As Integer = 14
+    Dim Start_Add As Integer = HMC4000_PY1
     Private Sub Frm_Volt_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         ' 1 asks for a load, 2 for a save; the flag is then cleared so each request runs once.
         If Define.ReadWriteFlag = 1 Then
@@ -81,7 +81,7 @@ Public Class Frm_Bat
     End Sub
     Private Sub Language_Translate()
         ''Language translate
-        If Define.InitValue(1) = 1 Then ''English
+        If Define.InitValue(1) = Language.英文 Then ''English
             MyControl1.CName = "Rated Volt"
             MyControl3.CName = "Charge Fail"
             MyControl2.CName = "Bat Over Volt"

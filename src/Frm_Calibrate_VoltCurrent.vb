@@ -6,7 +6,7 @@ Public Class Frm_Calibrate_VoltCurrent
 
     Private Sub Frm_Calibrate_VoltCurrent_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim i As Integer
-        If InitValue(1) = 0 Then
+        If InitValue(1) = Language.简体中文 Then
             Column1.HeaderText = "寄存器"
             Column2.HeaderText = "数值"
             Button1.Text = "写入"

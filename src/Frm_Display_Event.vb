@@ -2,7 +2,7 @@
 Public Class Frm_Display_Event
 
     Private Sub Frm_Display_Event_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        If InitValue(1) = 0 Then
+        If InitValue(1) = Language.简体中文 Then
             Column1.HeaderText = "类型"
             Column2.HeaderText = "名称"
             Column3.HeaderText = "数值"

@@ -19,7 +19,7 @@ Module HMC4000MainF
         ' overwrites it with the speed that answers.
         COM.BaudRate = InitValue(3)
         COM.DataBits = 8
-        COM.StopBits = 2
+        COM.StopBits = IO.Ports.StopBits.Two
         FrmMain.ToolStripMenuItem1.Checked = False
         FrmMain.ToolStripMenuItem2.Checked = False
         FrmMain.ToolStripMenuItem3.Checked = False
@@ -46,18 +46,18 @@ Module HMC4000MainF
         Dim i As UShort
 
         For i = 0 To 10
-            ' InitValue(1) = 0 selects the CN copy, any other value the US copy. Only the current
-            ' language's copy takes the edit, but both are packed.
+            ' InitValue(1) = Language.简体中文 selects the CN copy, any other value the US copy. Only
+            ' the current language's copy takes the edit, but both are packed.
             Config_string_define(i) = Str_sd(Config_string_define(i), False)
-            If InitValue(1) = 0 Then
+            If InitValue(1) = Language.简体中文 Then
                 Config_string_define_CN(i) = Config_string_define(i)
             Else
                 Config_string_define_US(i) = Config_string_define(i)
             End If
             ' String k occupies ten words at 339 + 10k (CN) and 449 + 10k (US). For example, k = 3
             ' uses 369-378 and 479-488.
-            Set_Str_Name(339 + 10 * i, Config_string_define_CN(i), 2)
-            Set_Str_Name(449 + 10 * i, Config_string_define_US(i), 2)
+            Set_Str_Name(HMC4000_PYStrStart + 10 * i, Config_string_define_CN(i), 2)
+            Set_Str_Name(HMC4000_PYStrStart_US + 10 * i, Config_string_define_US(i), 2)
         Next
 
     End Sub
@@ -70,9 +70,9 @@ Module HMC4000MainF
         ' editable strings. Any other flag fills both.
         If Config_flag = 1 Then
             For k2 = 0 To 10
-                Config_string_define_CN_dis(k2) = Get_Str_Name(339 + 10 * k2, Config_flag, True)
-                Config_string_define_US_dis(k2) = Get_Str_Name(449 + 10 * k2, Config_flag, True)
-                If InitValue(1) = 0 Then
+                Config_string_define_CN_dis(k2) = Get_Str_Name(HMC4000_PYStrStart + 10 * k2, Config_flag, True)
+                Config_string_define_US_dis(k2) = Get_Str_Name(HMC4000_PYStrStart_US + 10 * k2, Config_flag, True)
+                If InitValue(1) = Language.简体中文 Then
                     Config_string_define_dis(k2) = Config_string_define_CN_dis(k2)
                 Else
                     Config_string_define_dis(k2) = Config_string_define_US_dis(k2)
@@ -81,9 +81,9 @@ Module HMC4000MainF
 
         ElseIf Config_flag = 2 Then
             For k2 = 0 To 10
-                Config_string_define_CN(k2) = Get_Str_Name(339 + 10 * k2, Config_flag, True)
-                Config_string_define_US(k2) = Get_Str_Name(449 + 10 * k2, Config_flag, True)
-                If InitValue(1) = 0 Then
+                Config_string_define_CN(k2) = Get_Str_Name(HMC4000_PYStrStart + 10 * k2, Config_flag, True)
+                Config_string_define_US(k2) = Get_Str_Name(HMC4000_PYStrStart_US + 10 * k2, Config_flag, True)
+                If InitValue(1) = Language.简体中文 Then
                     Config_string_define(k2) = Config_string_define_CN(k2)
                 Else
                     Config_string_define(k2) = Config_string_define_US(k2)
@@ -92,9 +92,9 @@ Module HMC4000MainF
         Else
 
             For k2 = 0 To 10
-                Config_string_define_CN(k2) = Get_Str_Name(339 + 10 * k2, Config_flag, True)
-                Config_string_define_US(k2) = Get_Str_Name(449 + 10 * k2, Config_flag, True)
-                If InitValue(1) = 0 Then
+                Config_string_define_CN(k2) = Get_Str_Name(HMC4000_PYStrStart + 10 * k2, Config_flag, True)
+                Config_string_define_US(k2) = Get_Str_Name(HMC4000_PYStrStart_US + 10 * k2, Config_flag, True)
+                If InitValue(1) = Language.简体中文 Then
                     Config_string_define_dis(k2) = Config_string_define_CN(k2)
                     Config_string_define(k2) = Config_string_define_CN(k2)
                 Else
@@ -119,7 +119,7 @@ Module HMC4000MainF
         ReadWriteFlag = 1
 
         If Not ReadModConfig() Then
-            MsgBox(Info(info_Text.读取数据失败), 16)
+            MsgBox(Info(info_Text.读取数据失败), MsgBoxStyle.Critical)
             Exit Function
         End If
         InData.CopyTo(ModConfig, 0)
@@ -163,9 +163,9 @@ Module HMC4000MainF
                     ' from 4864, 203-244 from 5888, 245-274 from 6144, 275-285 from 4608, 286-338
                     ' from 8448, 339-448 from 32768 and 449-558 from 36864. For example, index 300
                     ' goes to 8448 + 14 = 8462.
-                    If i < 14 Then
+                    If i < HMC4000_PY1 Then
                         configaddr = 4096 + i
-                    ElseIf i < 63 Then
+                    ElseIf i < HMC4000_PY2 Then
                         ' While RealTimeData(30) is below 35, indexes 53 to 62 are not written.
                         ' Setting i to 62 makes Next resume at 63, the first index of the next
                         ' block.
@@ -175,9 +175,9 @@ Module HMC4000MainF
                                 i = 62
                             End If
                         End If
-                        configaddr = 4352 + i - 14
-                    ElseIf i < 203 Then
-                        configaddr = 4864 + i - 63
+                        configaddr = 4352 + i - HMC4000_PY1
+                    ElseIf i < HMC4000_PY3 Then
+                        configaddr = 4864 + i - HMC4000_PY2
                         If i = 133 Or i = 168 Then
                             ' Indexes 133 and 168 are skipped only when their new value is 4 and
                             ' RealTimeData(30) is below 21. The empty Then branch lets every other
@@ -187,36 +187,36 @@ Module HMC4000MainF
                                 faultread = True
                             End If
                         End If
-                    ElseIf i < 245 Then
-                        configaddr = 5888 + i - 203
-                    ElseIf i < 275 Then
-                        configaddr = 6144 + i - 245
-                    ElseIf i < 286 Then
-                        configaddr = 4608 + i - 275
-                    ElseIf i < 339 Then
-                        configaddr = 8448 + i - 286
-                    ElseIf i < 449 Then
+                    ElseIf i < HMC4000_PY4 Then
+                        configaddr = 5888 + i - HMC4000_PY3
+                    ElseIf i < HMC4000_PY5 Then
+                        configaddr = 6144 + i - HMC4000_PY4
+                    ElseIf i < HMC4000_PY6 Then
+                        configaddr = 4608 + i - HMC4000_PY5
+                    ElseIf i < HMC4000_PYStrStart Then
+                        configaddr = 8448 + i - HMC4000_PY6
+                    ElseIf i < HMC4000_PYStrStart_US Then
                         ' configaddr briefly holds the string number, at ten words per string. For
                         ' example, index 352 is string 1, and if its flag is not 1 the whole
                         ' string is skipped by moving i to 358.
-                        configaddr = (i - 339) \ 10
+                        configaddr = (i - HMC4000_PYStrStart) \ 10
                         If Not Config_string_addr(configaddr) = 1 Then
                             faultread = True
-                            i = 339 + (configaddr + 1) * 10 - 1
+                            i = HMC4000_PYStrStart + (configaddr + 1) * 10 - 1
                         End If
-                        configaddr = 32768 + i - 339
+                        configaddr = 32768 + i - HMC4000_PYStrStart
 
                     Else
-                        configaddr = (i - 449) \ 10
+                        configaddr = (i - HMC4000_PYStrStart_US) \ 10
                         If Not Config_string_addr(configaddr) = 1 Then
                             faultread = True
-                            i = 449 + (configaddr + 1) * 10 - 1
+                            i = HMC4000_PYStrStart_US + (configaddr + 1) * 10 - 1
                         End If
-                        configaddr = 36864 + i - 449
+                        configaddr = 36864 + i - HMC4000_PYStrStart_US
                     End If
                     If Not faultread Then
                         If Not ReadWriteData(0, 6, configaddr, IndataConfig(i), 0) Then
-                            buf = MsgBox(Info(info_Text.写入数据失败), 53)
+                            buf = MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Exclamation + MsgBoxStyle.RetryCancel)
                             ' Retry steps i back so that Next repeats the same index. Cancel
                             ' leaves the loop before the bar reaches 100.
                             If buf = MsgBoxResult.Retry Then i = i - 1 Else Exit For
@@ -245,7 +245,7 @@ Module HMC4000MainF
     '选择控制器型号
     Public Sub ContorlTypeSelect()
         ' Codes map as 0 MPU, 1 CAN and 3 M-CAN; 2 and any other value fall to M-MPU.
-        If (ContorlType = 1) Then
+        If (ContorlType = HMC4000CAN) Then
             InitValue(0) = "HMC4000CAN"
             FrmMain.HMC4000CANMenuItem.Checked = True
             FrmMain.HMC4000MPUMenuItem.Checked = False
@@ -255,7 +255,7 @@ Module HMC4000MainF
             ' Nodes.Item(1) needs at least two root nodes after TreeLanguage.
             FrmMain.TreeView1.SelectedNode = FrmMain.TreeView1.Nodes.Item(1)
 
-        ElseIf (ContorlType = 0) Then
+        ElseIf (ContorlType = HMC4000MPU) Then
             InitValue(0) = "HMC4000MPU"
             FrmMain.HMC4000CANMenuItem.Checked = False
             FrmMain.HMC4000MPUMenuItem.Checked = True
@@ -263,7 +263,7 @@ Module HMC4000MainF
             FrmMain.HMC4000M_MPUMenuItem.Checked = False
             FrmMain.TreeLanguage()
             FrmMain.TreeView1.SelectedNode = FrmMain.TreeView1.Nodes.Item(1)
-        ElseIf (ContorlType = 3) Then
+        ElseIf (ContorlType = HMC4000M_CAN) Then
             InitValue(0) = "HMC4000M-CAN"
             FrmMain.HMC4000CANMenuItem.Checked = False
             FrmMain.HMC4000MPUMenuItem.Checked = False
@@ -333,7 +333,7 @@ Module HMC4000MainF
                             InitValue(3) = CStr(4800)
                         End If
                         COM.DataBits = 8
-                        COM.StopBits = 2
+                        COM.StopBits = IO.Ports.StopBits.Two
                         COM.Open()
                         If ReadWriteData(ModAddr, 3, 6422, 1, 0) Then Exit For
                     Next
@@ -348,7 +348,7 @@ Module HMC4000MainF
                 End If
                 ContorlType = InData(0)
                 ' Only model codes 0 to 3 are accepted; any other value restarts the cycle.
-                If (Not (ContorlType = 1 Or ContorlType = 0 Or ContorlType = 3) And Not (ContorlType = 2)) Then WorkNum = 0 : Exit Select
+                If (Not (ContorlType = HMC4000CAN Or ContorlType = HMC4000MPU Or ContorlType = HMC4000M_CAN) And Not (ContorlType = HMC4000M_MPU)) Then WorkNum = 0 : Exit Select
                 If Not ReadModConfig() Then
                     WorkNum = 0
                 Else
@@ -368,17 +368,17 @@ Module HMC4000MainF
                 Next
                 ' RealTimeData(29) still holds the previous poll's value here, since the block is
                 ' read further down in this step.
-                If RealTimeData(29) = 0 Then
+                If RealTimeData(29) = HMC4000MPU Then
                     ContorlTypeStr = "HMC4000MPU"
 
-                ElseIf RealTimeData(29) = 1 Then
+                ElseIf RealTimeData(29) = HMC4000CAN Then
                     ContorlTypeStr = "HMC4000CAN"
-                ElseIf RealTimeData(29) = 2 Then
+                ElseIf RealTimeData(29) = HMC4000M_MPU Then
                     ContorlTypeStr = "HMC4000M-MPU"
-                ElseIf RealTimeData(29) = 3 Then
+                ElseIf RealTimeData(29) = HMC4000M_CAN Then
                     ContorlTypeStr = "HMC4000M-CAN"
                 Else
-                    ContorlTypeStr = IIf(InitValue(1) = 0, "型号检测中", "Type is checking ")
+                    ContorlTypeStr = IIf(InitValue(1) = Language.简体中文, "型号检测中", "Type is checking ")
                 End If
 
                 FrmMain.Text = ContorlTypeStr + "  V" + ContorlSoftVerStr
@@ -390,7 +390,7 @@ Module HMC4000MainF
                 ' RealTimeData(30) is register 46 again. 112, 109 or 107 words are read when
                 ' RealTimeData(30) is at least 35, at least 26, or lower.
                 If RealTimeData(30) >= 35 Then
-                    If Not ReadWriteData(ModAddr, 3, 16, 112, 0) Then WorkNum = 0 : Exit Select
+                    If Not ReadWriteData(ModAddr, 3, 16, RealData_PY1, 0) Then WorkNum = 0 : Exit Select
                     For i = 0 To 111
                         RealTimeData(i) = InData(i)
                     Next
@@ -408,8 +408,8 @@ Module HMC4000MainF
                 Select Case Tag_treeview
                     ' JZSJData is refreshed only while this tree tag is selected, which keeps the
                     ' other polls shorter.
-                    Case 1183744
-                        If Not ReadWriteData(ModAddr, 3, 6400, 59, 0) Then
+                    Case &H121000
+                        If Not ReadWriteData(ModAddr, 3, 6400, JZ_PY1, 0) Then
                             WorkNum = 0
                         Else
                             For i = 0 To 58
@@ -457,16 +457,16 @@ Module HMC4000MainF
                     FrmMain.fr.Enabled = True
 
 
-                    FrmMain.ToolStripLabel4.Text = IIf(InitValue(1) = 1, "Current Module:", "当前模块：")
+                    FrmMain.ToolStripLabel4.Text = IIf(InitValue(1) = Language.英文, "Current Module:", "当前模块：")
                     FrmMain.ToolStripLabel4.Visible = True
                     ContorlTypeSelect()
                     FrmMain.ToolStripTextBox4.Text = InitValue(0)
                     FrmMain.ToolStripTextBox4.Visible = True
 
-                    MsgBox(Info(info_Text.读取配置完成), 64, Info(info_Text.提示))
+                    MsgBox(Info(info_Text.读取配置完成), MsgBoxStyle.Information, Info(info_Text.提示))
 
                 Else
-                    MsgBox(Info(info_Text.读取数据失败), 64, Info(info_Text.提示))
+                    MsgBox(Info(info_Text.读取数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
 
 
                 End If
@@ -487,7 +487,7 @@ Module HMC4000MainF
                 If (OperatePower = 1 Or OperatePower = 2 Or OperatePower = 4 Or OperatePower = 5) Then
                     FrmMain.ToolStripProgressBar1.Value = 0
                     FrmMain.ToolStripProgressBar1.Visible = True
-                    FrmMain.Button1.Text = IIf(InitValue(1) = 1, "Cancel", "取消")
+                    FrmMain.Button1.Text = IIf(InitValue(1) = Language.英文, "Cancel", "取消")
                     FrmMain.Button1.Visible = True
                     ReadWriteFlag = 2
                     FrmMain.fr.Enabled = False
@@ -501,7 +501,7 @@ Module HMC4000MainF
                     If Not ReadModConfig() Then
                         FrmMain.ToolStripProgressBar1.Visible = False
                         FrmMain.Button1.Visible = False
-                        MsgBox(Info(info_Text.写入数据失败), 64, Info(info_Text.提示))
+                        MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                         WorkNum = 0
                         Exit Select
                     End If
@@ -513,7 +513,7 @@ Module HMC4000MainF
                         If Not ReadModConfig() Then
                             FrmMain.ToolStripProgressBar1.Visible = False
                             FrmMain.Button1.Visible = False
-                            MsgBox(Info(info_Text.写入数据失败), 64, Info(info_Text.提示))
+                            MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                             WorkNum = 0
                         Else
                             InData.CopyTo(ModConfig, 0)
@@ -521,7 +521,7 @@ Module HMC4000MainF
                             AlarmName() '得到所有故障名称
                             FrmMain.ToolStripProgressBar1.Visible = False
                             FrmMain.Button1.Visible = False
-                            MsgBox(Info(info_Text.模块配置写入完成), 64, Info(info_Text.提示))
+                            MsgBox(Info(info_Text.模块配置写入完成), MsgBoxStyle.Information, Info(info_Text.提示))
 
                         End If
 
@@ -529,10 +529,10 @@ Module HMC4000MainF
                     Else
                         FrmMain.ToolStripProgressBar1.Visible = False
                         FrmMain.Button1.Visible = False
-                        MsgBox(Info(info_Text.写入数据失败), 64, Info(info_Text.提示))
+                        MsgBox(Info(info_Text.写入数据失败), MsgBoxStyle.Information, Info(info_Text.提示))
                     End If
                 Else
-                    MsgBox(Info(info_Text.密码错误或无权操作), 64, Info(info_Text.提示))
+                    MsgBox(Info(info_Text.密码错误或无权操作), MsgBoxStyle.Information, Info(info_Text.提示))
                     FrmMain.ToolStripProgressBar1.Visible = False
                     FrmMain.Button1.Visible = False
                     FrmMain.ToolStripProgressBar1.Value = 0

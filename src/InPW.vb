@@ -2,10 +2,10 @@
 Public Class InPW
 
     Private Sub InPW_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        Text = IIf(InitValue(1) = 1, "Password", "密码")
-        Label1.Text = IIf(InitValue(1) = 1, "Enter the password:", "请输入密码：")
-        OK_Button.Text = IIf(InitValue(1) = 1, "OK", "确定")
-        Cancel_Button.Text = IIf(InitValue(1) = 1, "Cancel", "取消")
+        Text = IIf(InitValue(1) = Language.英文, "Password", "密码")
+        Label1.Text = IIf(InitValue(1) = Language.英文, "Enter the password:", "请输入密码：")
+        OK_Button.Text = IIf(InitValue(1) = Language.英文, "OK", "确定")
+        Cancel_Button.Text = IIf(InitValue(1) = Language.英文, "Cancel", "取消")
         TextBox1.Clear()
     End Sub
 
