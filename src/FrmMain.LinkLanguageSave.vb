@@ -64,28 +64,25 @@ Partial Public Class FrmMain
         TmrMain.Stop()
 
         HMC4000MainF.HMC4000_Main()
-        Dim ss As ToolStripStatusLabel
         If ComData_Err Or Com_Err Then
             ' While the link is down, poll every 500 ms.
             TmrMain.Interval = 500
-            ss = ToolStripStatusLabel2
-            ss.Text = Common.Info(ParaSet.info_Text.未连接)
+            ToolStripStatusLabel2.Text = Common.Info(ParaSet.info_Text.未连接)
             ToolStripButton9.Enabled = False
             ToolStripButton8.Enabled = False
             写入配置WToolStripMenuItem.Enabled = False
             读取配置RToolStripMenuItem.Enabled = False
             ' Tag flips between 0 and 1 on each tick, so the status icon alternates every 500 ms
             ' while disconnected.
-            If ss.Tag = 1 Then
-                ss.Image = My.Resources.通讯连接
-                ss.Tag = 0
+            If ToolStripStatusLabel2.Tag = 1 Then
+                ToolStripStatusLabel2.Image = My.Resources.通讯连接
+                ToolStripStatusLabel2.Tag = 0
             Else
-                ss.Image = My.Resources.通讯故障
-                ss.Tag = 1
+                ToolStripStatusLabel2.Image = My.Resources.通讯故障
+                ToolStripStatusLabel2.Tag = 1
             End If
 
 
-            ss = Nothing
             ' If a config read-mode or write was under way when the link dropped, hide its
             ' progress bar and Button1.
             If ComCmd.RModeConfig Or ComCmd.WConfig Then
@@ -121,25 +118,21 @@ Partial Public Class FrmMain
             If ContorlType = HMC4000CAN Or ContorlType = HMC4000MPU Or ContorlType = HMC4000M_CAN Or ContorlType = HMC4000M_MPU Then
 
                 If BitDataN(BitData(0), 1) Then
-                    ss = ToolStripStatusLabel6
-                    ss.Visible = True
-                    ss.Text = Common.Info(ParaSet.info_Text.停机报警)
-                    ss.ForeColor = Color.White
-                    ss.BackColor = Color.Red
+                    ToolStripStatusLabel6.Visible = True
+                    ToolStripStatusLabel6.Text = Common.Info(ParaSet.info_Text.停机报警)
+                    ToolStripStatusLabel6.ForeColor = Color.White
+                    ToolStripStatusLabel6.BackColor = Color.Red
                 ElseIf BitDataN(BitData(0), 2) Then
-                    ss = ToolStripStatusLabel6
-                    ss.Visible = True
-                    ss.Text = Common.Info(ParaSet.info_Text.警告报警)
-                    ss.ForeColor = Color.Black
-                    ss.BackColor = Color.Yellow
+                    ToolStripStatusLabel6.Visible = True
+                    ToolStripStatusLabel6.Text = Common.Info(ParaSet.info_Text.警告报警)
+                    ToolStripStatusLabel6.ForeColor = Color.Black
+                    ToolStripStatusLabel6.BackColor = Color.Yellow
 
                 Else
-                    ss = ToolStripStatusLabel6
-                    ss.Text = ""
-                    ss.Visible = False
+                    ToolStripStatusLabel6.Text = ""
+                    ToolStripStatusLabel6.Visible = False
 
                 End If
-                ss = Nothing
 
             End If
 
@@ -469,14 +462,6 @@ Partial Public Class FrmMain
 
     Private Sub 另存为ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 另存为ToolStripMenuItem.Click
         Dim MDFile As SaveFileDialog = New SaveFileDialog()
-        Dim itemp As Integer
-
-        Dim j As Integer
-
-
-        Dim s_text As String
-        itemp = 0
-        j = 0
 
         With MDFile
             .FileName = ""
@@ -485,8 +470,6 @@ Partial Public Class FrmMain
             ' The chosen path is kept in ToolStripTextBox4, so later plain saves go to the same
             ' file.
             If (MDFile.ShowDialog() = Windows.Forms.DialogResult.OK) Then   'ShowDiaLog()选择确定
-                s_text = fr.Text
-
                 ToolStripLabel4.Text = IIf(InitValue(1) = Language.英文, "Config File:", "配置文件：")
                 ToolStripLabel4.Visible = True
 

@@ -13,11 +13,10 @@ Partial Public Class FrmMain
         Dim FileNumTemp As Integer
 
         Dim info As String = ""
-        ' 1001 slots, but j only reaches 350, so the unfilled slots stay Nothing and the loop
-        ' below skips them.
+        ' 1001 slots, but Hold_i only reaches 350, so the unfilled slots stay Nothing and the
+        ' loop below skips them.
         Dim Dim_String As String() = New String(1000) {}
         Dim Hold_i As Integer = 0
-        Dim j As Integer = 0
         Try
             FileNumTemp = FreeFile()
             ' OpenMode.Output recreates the file on every run; pd_PrintPage reads it back from the
@@ -58,11 +57,11 @@ Partial Public Class FrmMain
 
                         Case 0, 6, 10, 14, 18, 22, 26, 30, 34, 38, 42, 46, 50, 54, 57, 58, 73, 81, 85, 89, 93, 97, 101, 105, 109, 113, 117, 121, 125, 135, 139, 143, 147, 151, 155, 159, 163, 167, 171, 175, 179, 183, 193, 196, 199, 200, 201, 210, 214, 217, 220, 223, 226, 229
                             ' One decimal place; for example, a raw 235 prints as 23.5.
-                            info = GetName(Hold_i) + "=" + Format(Common.Cint16(IndataConfig(Hold_i)) / 10, "0.0").ToString()
+                            info = GetName(Hold_i) + "=" + Format(Common.Cint16(IndataConfig(Hold_i)) / 10, "0.0")
 
                         Case 53, 2291, 2298, 2305, 2312, 2319
                             ' Two decimal places; for example, a raw 1234 prints as 12.34.
-                            info = GetName(Hold_i) + "=" + Format(Common.Cint16(IndataConfig(Hold_i)) / 100, "0.00").ToString()
+                            info = GetName(Hold_i) + "=" + Format(Common.Cint16(IndataConfig(Hold_i)) / 100, "0.00")
 
                         Case 1, 4, 8, 12, 16, 20, 24, 28, 32, 36, 40, 44, 48, 52, 56, 76, 79, 83, 87, 91, 95, 99, 103, 107, 111, 115, 119, 123, 127, 133, 137, 141, 145, 149, 153, 157, 161, 165, 169, 173, 177, 181, 191, 194, 197, 213, 216, 219, 222, 225, 228
                             ' Values other than 0 or 1 keep the plain number set before the
@@ -175,9 +174,8 @@ Partial Public Class FrmMain
                     End Select
 
 
-                    Dim_String(j) = info
+                    Dim_String(Hold_i) = info
                     Hold_i += 1
-                    j += 1
                 End While
             End If
 

@@ -23,10 +23,9 @@ Partial Public Class FrmMain
         Dim Ver As Double, VerNo As Int32, No As Int32
 
         Dim OpenDialog As New OpenFileDialog()
-        Dim ContorlType As String = "", mStr As String = "", iIndex As UInt16 = 0, Sn As UInt16 = 0, FileIndex As UInt16 = 0, n As UInt16 = 0, LFlag As Boolean = False
+        Dim ContorlType As String = "", mStr As String = "", iIndex As UInt16 = 0, FileIndex As UInt16 = 0, n As UInt16 = 0, LFlag As Boolean = False
         OpenDialog.Filter = "config.hgm|*.hgm"
-        Dim Open_File As Boolean = OpenDialog.ShowDialog(CType(Me, IWin32Window)) = Windows.Forms.DialogResult.OK
-        If Open_File Then
+        If OpenDialog.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
             Display_Output_Costom = True
             Dim Filename As String = OpenDialog.FileName
             ToolStripTextBox4.Text = Filename
@@ -385,8 +384,6 @@ Partial Public Class FrmMain
             MsgBox(Info(info_Text.是否打开此应用程序))
             Close()
         End If
-        myProcess = vbNullString
-        Temp_Count = 0
         Dim eAdd As Integer = 0
         ToolStripTextBox3.BeginUpdate()
         For eAdd = 1 To 254 '加载GPS串口COM
@@ -395,24 +392,22 @@ Partial Public Class FrmMain
         ToolStripTextBox3.EndUpdate()
         HMC4000MainF.Works()
         ComCheck()
-        Dim strToHash As String = InitValue(0)
-
-        If strToHash = "HMC4000CAN" Then
+        If InitValue(0) = "HMC4000CAN" Then
             HMC4000CANMenuItem.Checked = True
             HMC4000MPUMenuItem.Checked = False
             HMC4000M_CANMenuItem.Checked = False
             HMC4000M_MPUMenuItem.Checked = False
-        ElseIf strToHash = "HMC4000MPU" Then
+        ElseIf InitValue(0) = "HMC4000MPU" Then
             HMC4000CANMenuItem.Checked = False
             HMC4000MPUMenuItem.Checked = True
             HMC4000M_CANMenuItem.Checked = False
             HMC4000M_MPUMenuItem.Checked = False
-        ElseIf strToHash = "HMC4000M-CAN" Then
+        ElseIf InitValue(0) = "HMC4000M-CAN" Then
             HMC4000CANMenuItem.Checked = False
             HMC4000MPUMenuItem.Checked = False
             HMC4000M_CANMenuItem.Checked = True
             HMC4000M_MPUMenuItem.Checked = False
-        ElseIf strToHash = "HMC4000M-MPU" Then
+        ElseIf InitValue(0) = "HMC4000M-MPU" Then
             HMC4000CANMenuItem.Checked = False
             HMC4000MPUMenuItem.Checked = False
             HMC4000M_CANMenuItem.Checked = False

@@ -110,7 +110,6 @@ Module HMC4000MainF
     '读取所有配置数据
     '返回：如果读取成功，则返回True,否则为False
     Public Function ReadConfig() As Boolean
-        Dim ReCount As UShort
         Dim Ret As Boolean = False
 
         ' A held port returns False without reading.
@@ -141,12 +140,9 @@ Module HMC4000MainF
     '返回：写入成功返回为True,否则为False
     Public Function WriteConfig() As Boolean
         Dim configaddr As UShort
-        Dim ReCount As UShort = 0
         Dim buf As MsgBoxResult
-        Dim ReCountlimit As UShort = 0
         Dim i As Integer
         Dim faultread As Boolean = False
-        Dim Ret As Boolean = False
 
         If Com_Hold = True Then Exit Function
 
@@ -169,7 +165,7 @@ Module HMC4000MainF
                         ' While RealTimeData(30) is below 35, indexes 53 to 62 are not written.
                         ' Setting i to 62 makes Next resume at 63, the first index of the next
                         ' block.
-                        If realtimedata(30) < 35 Then
+                        If RealTimeData(30) < 35 Then
                             If i >= 53 Then
                                 faultread = True
                                 i = 62
@@ -182,7 +178,7 @@ Module HMC4000MainF
                             ' Indexes 133 and 168 are skipped only when their new value is 4 and
                             ' RealTimeData(30) is below 21. The empty Then branch lets every other
                             ' case be written.
-                            If Not (IndataConfig(i) = 4) Or realtimedata(30) >= 21 Then
+                            If Not (IndataConfig(i) = 4) Or RealTimeData(30) >= 21 Then
                             Else
                                 faultread = True
                             End If
@@ -230,7 +226,7 @@ Module HMC4000MainF
                 End If
                 ' Progress runs from 30 to 100 across the loop. For example, i = 279 gives 30 +
                 ' 19530 \ 558 = 65, and only i = 558 reaches 100.
-                HMC4000.FrmMain.ToolStripProgressBar1.Value = 30 + i * 70 \ 558
+                FrmMain.ToolStripProgressBar1.Value = 30 + i * 70 \ 558
                 faultread = False
             Next
         Else
@@ -239,7 +235,7 @@ Module HMC4000MainF
         ' Success is judged only by the bar reaching 100, which needs index 558 to complete. An
         ' early exit, or a model name not starting with HMC4000, leaves the result False when the
         ' bar starts at 0, as step 6 sets it.
-        If 100 = HMC4000.FrmMain.ToolStripProgressBar1.Value Then WriteConfig = True
+        If FrmMain.ToolStripProgressBar1.Value = 100 Then WriteConfig = True
     End Function
 
     '选择控制器型号
@@ -288,15 +284,15 @@ Module HMC4000MainF
         ' Each call runs one step of a state machine. Any failure sets WorkNum to 0, so the next
         ' call restarts at step 1 and reopens the port. Each later step returns to 2 when its
         ' command flag is clear, so step 3 runs next.
-        WorkNum = WorkNum + 1S
+        WorkNum = WorkNum + 1
         Select Case WorkNum
             Case 1
                 ComCmd.RConfig = False
                 ComCmd.WConfig = False
                 ComCmd.RData = True
                 ComCmd.RModeConfig = True
-                ComCmd.WriteJZData = 0UI
-                ComCmd.RemoteControl = False
+                ComCmd.WriteJZData = 0
+                ComCmd.RemoteControl = 0
                 If Com_Err = False Then
                     If OpenCom() = False Then
                         WorkNum = 0
@@ -318,19 +314,19 @@ Module HMC4000MainF
                         If COM.IsOpen Then COM.Close()
                         If i = 0 Then
                             COM.BaudRate = 9600
-                            InitValue(3) = CStr(9600)
+                            InitValue(3) = "9600"
                         ElseIf i = 1 Then
                             COM.BaudRate = 19200
-                            InitValue(3) = CStr(19200)
+                            InitValue(3) = "19200"
                         ElseIf i = 2 Then
                             COM.BaudRate = 38400
-                            InitValue(3) = CStr(38400)
+                            InitValue(3) = "38400"
                         ElseIf i = 3 Then
                             COM.BaudRate = 2400
-                            InitValue(3) = CStr(2400)
+                            InitValue(3) = "2400"
                         ElseIf i = 4 Then
                             COM.BaudRate = 4800
-                            InitValue(3) = CStr(4800)
+                            InitValue(3) = "4800"
                         End If
                         COM.DataBits = 8
                         COM.StopBits = IO.Ports.StopBits.Two
@@ -590,7 +586,7 @@ Module HMC4000MainF
                     End If
 
                 End If
-                ComCmd.ClrEventLog = 0
+                ComCmd.ClrEventLog = False
                 If WorkNum = 8 And ComCmd.WriteJZData = 0 Then WorkNum = 2
             Case 9
                 If (ComCmd.WriteJZData = 0) Then WorkNum = 2 : Exit Select
@@ -627,9 +623,7 @@ Module HMC4000MainF
     '读取报警记录
     Public Function ReadAlarmlog() As Boolean
         Dim inputstring As String
-        Dim i As Byte, j As Byte, EventLen As Byte, SetLogAddr As Byte, Tempi As Byte, rAddr As Byte
-        Dim buf() As String
-        Dim k2 As Byte
+        Dim i As Byte, EventLen As Byte, SetLogAddr As Byte, Tempi As Byte, rAddr As Byte
 
         ' The header holds two words: the record count and SetLogAddr.
         If Not ReadWriteData(ModAddr, 3, 24576, 2, 0) Then
