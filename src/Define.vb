@@ -130,7 +130,7 @@ Module Define
     ''' Seven slots, index-matched to the seven labels in InitStr, so both arrays must keep the same
     ''' length.
     ''' </summary>
-    Public InitValue(6 ) As String
+    Public InitValue(6) As String
 
     Public OperatePW(1, 1) As String
     Public RemoteContorlFlag As Byte = 1

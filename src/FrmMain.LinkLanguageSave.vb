@@ -8,7 +8,7 @@ Partial Public Class FrmMain
     ''' Handles all five baud-rate menu items. On a USB link nothing here changes; on a serial link
     ''' the port is closed and is not reopened by this handler.
     ''' </summary>
-    Private Sub ToolStripMenuItemNum1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click, ToolStripMenuItem2.Click, ToolStripMenuItem3.Click, ToolStripMenuItem4.Click, ToolStripMenuItem5.Click
+    Private Sub 波特率MenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click, ToolStripMenuItem2.Click, ToolStripMenuItem3.Click, ToolStripMenuItem4.Click, ToolStripMenuItem5.Click
         If InitValue(2) = "USB" Then
 
         Else
@@ -147,16 +147,16 @@ Partial Public Class FrmMain
 
     Public Sub OpenHelp()
 
-        Dim FilePathbird As String = ""
+        Dim HelpFile As String = ""
         ' Language index 0 opens the Chinese help. Any other value opens the English file.
         If InitValue(1) = Language.简体中文 Then
-            FilePathbird = Application.StartupPath + "\Help_CN.chm"
+            HelpFile = Application.StartupPath + "\Help_CN.chm"
         ElseIf InitValue(1) = Language.英文 Then
-            FilePathbird = Application.StartupPath + "\Help_US.chm"
+            HelpFile = Application.StartupPath + "\Help_US.chm"
         Else
-            FilePathbird = Application.StartupPath + "\Help_US.chm"
+            HelpFile = Application.StartupPath + "\Help_US.chm"
         End If
-        Help.ShowHelp(Me, FilePathbird)
+        Help.ShowHelp(Me, HelpFile)
     End Sub
     '获取
     Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click, 读取配置RToolStripMenuItem.Click

@@ -15,7 +15,7 @@ Partial Public Class FrmMain
         Dim info As String = ""
         ' 1001 slots, but Hold_i only reaches 350, so the unfilled slots stay Nothing and the
         ' loop below skips them.
-        Dim Dim_String As String() = New String(1000) {}
+        Dim PrintLines As String() = New String(1000) {}
         Dim Hold_i As Integer = 0
         Try
             FileNumTemp = FreeFile()
@@ -174,23 +174,23 @@ Partial Public Class FrmMain
                     End Select
 
 
-                    Dim_String(Hold_i) = info
+                    PrintLines(Hold_i) = info
                     Hold_i += 1
                 End While
             End If
 
             Dim i As Integer = 0
 
-            For i = 0 To Dim_String.GetUpperBound(0)
+            For i = 0 To PrintLines.GetUpperBound(0)
 
-                If Dim_String(i) Is Nothing Then
+                If PrintLines(i) Is Nothing Then
                 Else
 
                     ' Only the slot at the upper bound is written without a trailing line break.
-                    If i = Dim_String.GetUpperBound(0) Then
-                        Print(FileNumTemp, Dim_String(i))
+                    If i = PrintLines.GetUpperBound(0) Then
+                        Print(FileNumTemp, PrintLines(i))
                     Else
-                        Print(FileNumTemp, Dim_String(i) + vbCrLf)
+                        Print(FileNumTemp, PrintLines(i) + vbCrLf)
                     End If
                 End If
             Next

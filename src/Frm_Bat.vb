@@ -5,7 +5,7 @@ Public Class Frm_Bat
     ''' voltage at 14 + 25 = 39.
     ''' </summary>
     Dim Start_Add As Integer = HMC4000_PY1
-    Private Sub Frm_Volt_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_Bat_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         ' 1 asks for a load, 2 for a save; the flag is then cleared so each request runs once.
         If Define.ReadWriteFlag = 1 Then
             ReadValue()
@@ -15,13 +15,13 @@ Public Class Frm_Bat
         Define.ReadWriteFlag = 0
     End Sub
 
-    Private Sub Frm_Volt_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Bat_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Saves on close so edits are written back without a save request.
         WriteValue() 'JUST FOR safety
 
     End Sub
 
-    Private Sub Frm_Volt_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Frm_Bat_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Language_Translate()
         ReadValue()
         ' A load asked for before the page opened is done; a dialog's EnabledChanged must not repeat it.

@@ -8,7 +8,7 @@ Partial Public Class LcdForm
         cmdx = 159
         cmdy = 52
         ' Text is drawn at the fixed pixel position 159,52, whatever the form's size.
-        Using LcdFont As New Font("Arail", 15, FontStyle.Bold)
+        Using LcdFont As New Font("Arial", 15, FontStyle.Bold)
             e.Graphics.DrawString("Please Select ContorlType", LcdFont, Brushes.Red, cmdx, cmdy)
         End Using
 
